@@ -1,0 +1,53 @@
+Partial Class frmChatting
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents BtnSend As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PnlTop As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents lblUsername As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SprChat As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SheetView1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TimerChat As System.Windows.Forms.Timer
+    Friend WithEvents BtnMenu As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnAlrim As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents CmsSetting As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 대화초대 As ToolStripMenuItem
+    Friend WithEvents 알림ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 채팅방나가기ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 창닫기ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BtnList As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents CmsChatCopy As ContextMenuStrip
+    Friend WithEvents tsmChatCopy As ToolStripMenuItem
+    Friend WithEvents LbList As DevComponents.DotNetBar.ListBoxAdv
+    Friend WithEvents ListBoxItem1 As DevComponents.DotNetBar.ListBoxItem
+    Friend WithEvents PnlList As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents BtnListExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents 채팅방이름변경ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PnlNameChange As System.Windows.Forms.Panel
+    Friend WithEvents TxtBangName As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents BtnOk As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents 채팅방글자크기ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PnlSizeChange As System.Windows.Forms.Panel
+    Friend WithEvents RbtnFont4 As RadioButton
+    Friend WithEvents RbtnFont3 As RadioButton
+    Friend WithEvents RbtnFont2 As RadioButton
+    Friend WithEvents RbtnFont1 As RadioButton
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents BtnOK2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnCancel2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents TxtChat As TextBox
+    Friend WithEvents 파일전송ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tsmFileDelete As ToolStripMenuItem
+    Friend WithEvents tsmFileDownload As ToolStripMenuItem
+End Class

@@ -1,0 +1,73 @@
+Imports DevComponents.DotNetBar
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmChatting
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The Finally makes the base Dispose run even if disposing the component container throws.
+        Try
+            ' Components are released only on an explicit Dispose, not from the finalizer, where
+            ' they may already have been finalized.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents tsmChatReply As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtReply As System.Windows.Forms.RichTextBox
+    Friend WithEvents CmsSo As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TsmSoSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmSoReg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmPaste As System.Windows.Forms.ToolStripMenuItem
+
+    ''' <summary>
+    ''' The arrays are declared without bounds and stay Nothing until they are assigned, so indexing
+    ''' them first would throw NullReferenceException.
+    ''' </summary>
+    Friend LocalUserRecord As cspVarSetup.clsVarSetup.userRecord,
+        OtherUserRecord As cspVarSetup.clsVarSetup.userRecord,
+        LocalComputerRecord As ComputerRecord,
+        OtherComputerRecord As ComputerRecord,
+        ChlAuto As Integer,
+        ComChatGubun As Boolean,
+        GroupChatting As Boolean,
+        GroupInviteChat As Boolean,
+        lblUsernames As String,
+        InviteID() As String,
+        InviteName() As String,
+        InviteAddCheck() As Boolean,
+        InviteAdd As Boolean
+
+    ''' <summary>
+    ''' Dim at class level makes these fields Private. Until set, the Booleans start False, the
+    ''' Integers 0 and the Strings Nothing.
+    ''' </summary>
+    Dim FormOpen As Boolean,
+        FormFocus As Boolean,
+        _localUserId As String,
+        lUsrRName As String,
+        _otherUserId As String,
+        ActivateEventDelay As Boolean,
+        ScrollTopCount As Integer,
+        PrechatAllread As Boolean,
+        PrechatReading As Boolean
+
+    ''' <summary>
+    ''' Every control field stays Nothing until InitializeComponent runs, so no control may be used
+    ''' before this call.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+End Class

@@ -1,0 +1,17 @@
+Imports System.Data.OleDb
+Imports pelnodexModCommon.clsCommon
+Imports renmeNo.ClickTalkVar
+Public Class frmLogin
+
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim fm As New frmMessenger
+
+        fm.ComLogin = True
+        ' Blocks until the messenger closes; only then does this form close.
+        fm.ShowDialog()
+        Me.Close()
+
+    End Sub
+
+
+End Class

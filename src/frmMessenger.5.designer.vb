@@ -1,0 +1,57 @@
+Partial Class frmMessenger
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents TabControlClass1 As TabControlClass
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents TxtUserSearch As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents BtnInviteChat As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TxtChatSearch As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents sTabUser2 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem1 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem2 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents sprUserList1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprUserList1_현재사용중 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprUserList1_중지 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprUserList2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprUserList2_현재사용중 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprUserList2_중지 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents ComboItem4 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem3 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem2 As DevComponents.Editors.ComboItem
+    Friend WithEvents ComboItem1 As DevComponents.Editors.ComboItem
+    Friend WithEvents Label3 As Label
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmsChatlist As ContextMenuStrip
+    Friend WithEvents TsmOpenChat As ToolStripMenuItem
+    Friend WithEvents TsmChatExit As ToolStripMenuItem
+    Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents CmsTrayIcon As ContextMenuStrip
+    Friend WithEvents TsmTrayOpen As ToolStripMenuItem
+    Friend WithEvents TsmLogout As ToolStripMenuItem
+    Friend WithEvents TsmExit As ToolStripMenuItem
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SprChatlist As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprChatlist_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TimerMessenger As Timer
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents PnlMemoList As Panel
+    Friend WithEvents SprGongtongMemo As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprGongtongMemo_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnGongtongWrite As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Panel13 As Panel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Label4 As Label
+End Class

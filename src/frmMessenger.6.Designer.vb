@@ -1,0 +1,53 @@
+Partial Class frmMessenger
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents LblBuseoMyung As Label
+    Friend WithEvents TsmChatAlrim As ToolStripMenuItem
+    Friend WithEvents TsmChatRead As ToolStripMenuItem
+    Private WithEvents StyleManager1 As DevComponents.DotNetBar.StyleManager
+    Friend WithEvents BtnAllAlrim As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBuseoWrite As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents SprBuseoMemo As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprBuseoMemo_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents CmsMemo As ContextMenuStrip
+    Friend WithEvents TsmMemoModify As ToolStripMenuItem
+    Friend WithEvents TsmMemoDelete As ToolStripMenuItem
+    Friend WithEvents TabPage5 As TabPage
+    Friend WithEvents TabPage6 As TabPage
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents LblSearchimage As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TxtComSearch As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents SprComChatlist As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprComChatlist_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Panel11 As Panel
+    Friend WithEvents BtnComAllAlrim As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents BtnComInviteChat As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label6 As Label
+    Friend WithEvents TxtComChatSearch As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents SprComList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SheetView1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents SheetView2 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TsmLock As ToolStripMenuItem
+    Friend WithEvents TxtPassword As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BtnUnLock As Button
+    Friend WithEvents Label8 As Label
+    Friend WithEvents LblLockMent As Label
+    Friend WithEvents TabControl1 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel4 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents FpSpread2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SheetView5 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents SheetView6 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabItem4 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel3 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItem3 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents SprComBuseo As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprComBuseo_현재사용중 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents SprComBuseo_중지 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents CmsComlist As ContextMenuStrip
+    Friend WithEvents TsmComChat As ToolStripMenuItem
+    Friend WithEvents TsmAllChoice As ToolStripMenuItem
+    Friend WithEvents TsmAllUnchioce As ToolStripMenuItem
+End Class
