@@ -1,4 +1,4 @@
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports renmeNo.modChat
 
 Public Class AlertMemo

@@ -1,7 +1,7 @@
 Option Explicit On
-Imports cspVarSetup.clsVarSetup
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexVarSetup.clsVarSetup
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType

@@ -46,7 +46,7 @@ Partial Public Class frmChatInvitation
     Friend WithEvents SprUserlistbuseo_현재사용중 As FarPoint.Win.Spread.SheetView
     Friend WithEvents SprUserlistbuseo_중지 As FarPoint.Win.Spread.SheetView
 
-    Friend CurrentUser As cspVarSetup.clsVarSetup.userRecord
+    Friend CurrentUser As pelnodexVarSetup.clsVarSetup.userRecord
     Friend CurrentComputer As modChat.ComputerRecord
     Friend ExistAuto As Integer
     Friend ExistUserID() As String

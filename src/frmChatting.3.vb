@@ -1,9 +1,9 @@
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports FarPoint.Win.Spread
 
 Imports MySql.Data.MySqlClient
 Imports FarPoint.Win
-Imports cspVarSetup.clsVarSetup
+Imports pelnodexVarSetup.clsVarSetup
 
 Partial Public Class frmChatting
     Inherits DevComponents.DotNetBar.OfficeForm

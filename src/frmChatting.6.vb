@@ -1,15 +1,15 @@
 Option Explicit On
 Imports MySql.Data.MySqlClient
-Imports cspModCommon.modCommon
-Imports cspModCommon.modCommon.SprSubFunctions
-Imports cspVarSetup.clsVarSetup
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModCommon.modCommon.SprSubFunctions
+Imports pelnodexVarSetup.clsVarSetup
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread.Model
 Imports System.Data.OleDb
 Imports System.IO
-Imports cspModCommon.modCommon.UserSetting
-Imports cspClickDemon.clsClick
+Imports pelnodexModCommon.modCommon.UserSetting
+Imports pelnodexClickDemon.clsClick
 
 Partial Public Class frmChatting
     Inherits DevComponents.DotNetBar.OfficeForm

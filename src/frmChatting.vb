@@ -1,4 +1,4 @@
-Imports DevComponents.DotNetBar
+﻿Imports DevComponents.DotNetBar
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmChatting
@@ -30,37 +30,9 @@ Partial Public Class frmChatting
     Friend WithEvents TsmCopy As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TsmPaste As System.Windows.Forms.ToolStripMenuItem
 
-    ''' <summary>
-    ''' The arrays are declared without bounds and stay Nothing until they are assigned, so indexing
-    ''' them first would throw NullReferenceException.
-    ''' </summary>
-    Friend LocalUserRecord As cspVarSetup.clsVarSetup.userRecord,
-        OtherUserRecord As cspVarSetup.clsVarSetup.userRecord,
-        LocalComputerRecord As ComputerRecord,
-        OtherComputerRecord As ComputerRecord,
-        ChlAuto As Integer,
-        ComChatGubun As Boolean,
-        GroupChatting As Boolean,
-        GroupInviteChat As Boolean,
-        lblUsernames As String,
-        InviteID() As String,
-        InviteName() As String,
-        InviteAddCheck() As Boolean,
-        InviteAdd As Boolean
+    Friend LocalUserRecord As pelnodexVarSetup.clsVarSetup.userRecord
 
-    ''' <summary>
-    ''' Dim at class level makes these fields Private. Until set, the Booleans start False, the
-    ''' Integers 0 and the Strings Nothing.
-    ''' </summary>
-    Dim FormOpen As Boolean,
-        FormFocus As Boolean,
-        _localUserId As String,
-        lUsrRName As String,
-        _otherUserId As String,
-        ActivateEventDelay As Boolean,
-        ScrollTopCount As Integer,
-        PrechatAllread As Boolean,
-        PrechatReading As Boolean
+    Dim FormOpen As Boolean
 
     ''' <summary>
     ''' Every control field stays Nothing until InitializeComponent runs, so no control may be used

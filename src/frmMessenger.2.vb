@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
-Imports cspClickDemon.modCommon
-Imports cspModCommon.CommonConstants
+Imports pelnodexClickDemon.modCommon
+Imports pelnodexModCommon.CommonConstants
 Imports FarPoint.Win.Spread
 Imports System.Drawing.Imaging
 Imports DevComponents.Editors.ValueFormatting

@@ -1,8 +1,8 @@
 Option Explicit On
 
-Imports cspVarSetup.clsVarSetup
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexVarSetup.clsVarSetup
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports FarPoint.Win
 Imports MySql.Data.MySqlClient
 

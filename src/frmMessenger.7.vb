@@ -1,7 +1,7 @@
-Imports cspClickDemon
-Imports cspModComSpread.modComSpread
-Imports cspModCommon.modCommon
-Imports cspVarSetup.clsVarSetup
+Imports pelnodexClickDemon
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmMessenger
