@@ -18,4 +18,12 @@ Public Class TabControlClass
         End If
         MyBase.OnDrawItem(e)
     End Sub
+
+    ''' <summary>
+    ''' Mono는 선택된 탭을 지워도 그 자리에 온 탭을 보이지 않으므로, 지운 뒤 선택된 탭을 보인다.
+    ''' </summary>
+    Protected Overrides Sub OnControlRemoved(e As ControlEventArgs)
+        MyBase.OnControlRemoved(e)
+        If SelectedTab IsNot Nothing Then SelectedTab.Visible = True
+    End Sub
 End Class

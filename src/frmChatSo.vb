@@ -47,10 +47,9 @@ Public Class frmChatSo
 
         Dim DbRecord As DataTable = My_SELECT(myCon, SelectSql, WSREC.DBDir)
 
-        ' With no rows returned, the sheet keeps the rows it already had.
+        SprList.Sheets(0).RowCount = DbRecord.Rows.Count
         If DbRecord.Rows.Count > 0 Then
             With SprList.Sheets(0)
-                .RowCount = DbRecord.Rows.Count
 
                 Dim i = 0
 
@@ -72,6 +71,7 @@ Public Class frmChatSo
 
     Private Sub ChkAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAll.CheckedChanged
         If FormLoadChk = True Then
+            ChatSoRead()
             With SprList.Sheets(0)
                 If ChkAll.Checked = False Then
                     .Columns(.Columns("등록자").Index).Visible = False
@@ -161,6 +161,7 @@ Public Class frmChatSo
 
         My_EXECUTE(myCon, DeleteSql, WSREC.DBDir)
         Clear()
+        ChatSoRead()
     End Sub
 
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click

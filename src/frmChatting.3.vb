@@ -348,8 +348,8 @@ Partial Public Class frmChatting
                 ReDim InviteID(0)
                 ReDim InviteName(0)
                 ReDim InviteAddCheck(0)
-                InviteID(0) = OtherComputerRecord.Name
-                InviteName(0) = OtherComputerRecord.Name
+                InviteID(0) = _otherUserId
+                InviteName(0) = If(ComChatGubun, OtherComputerRecord.Name, OtherUserRecord.Name)
                 InviteAddCheck(0) = True
                 InviteUserADDMessage(ChlAuto, GroupChatting, ComChatGubun)
             End If

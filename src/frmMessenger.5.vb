@@ -36,6 +36,18 @@ Partial Public Class frmMessenger
         End If
     End Sub
 
+    Private Sub sTabUser2_SelectedTabChanged(sender As Object, e As DevComponents.DotNetBar.TabStripTabChangedEventArgs) Handles sTabUser2.SelectedTabChanged
+        ' 부서별(1) 목록은 이름 검색을 쓰지 않으므로 검색창을 숨긴다.
+        If sTabUser2.SelectedTabIndex = 1 Then
+            TxtUserSearch.Visible = False
+            LabelX4.Visible = False
+        Else
+            TxtUserSearch.Visible = True
+            LabelX4.Visible = True
+        End If
+        UserlistLoad()
+    End Sub
+
     Private Sub ComputerListLoad(Optional ByVal LoginStateCheck As Boolean = False)
 
         Dim SearchName As String
@@ -283,6 +295,49 @@ Partial Public Class frmMessenger
 
     End Sub
 
+    Private Sub SprComBuseo_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles SprComBuseo.ButtonClicked
+        ' Header clicks arrive with a negative row and are ignored.
+        If e.Row < 0 Then Exit Sub
+        Dim m_sheetView = SprComBuseo.Sheets(0)
+        If e.Column = m_sheetView.Columns("부서").Index Then
+            '버튼 클릭 이벤트에서 Value값은 이전 상태를 유지하므로 True(접힘)이면 펼친다
+            Dim tempBChecked As Boolean = False
+            If m_sheetView.Cells(e.Row, e.Column).Value = True Then tempBChecked = True
+            Dim strDeptCode = Trim(m_sheetView.Cells(e.Row, m_sheetView.Columns("부서코드").Index).Text)
+            If Trim(strDeptCode) = "" Then Exit Sub
+            Call modChat.subItemChecked(SprComBuseo, SprComBuseo.ActiveSheetIndex, e.Row, strDeptCode, tempBChecked)
+        ElseIf e.Column = m_sheetView.Columns("Check").Index Then
+            ' 부서 머리행의 체크: 다음 머리행까지 소속 컴퓨터의 체크를 뒤집는다.
+            If TypeOf (m_sheetView.Cells(e.Row, 2).CellType) Is CheckBoxCellType Then
+                For r = e.Row + 1 To m_sheetView.RowCount - 1
+                    If Not (m_sheetView.Cells(r, 2).CellType Is Nothing) Then
+                        Exit For
+                    End If
+                    If m_sheetView.Cells(r, 1).Value = True Then
+                        m_sheetView.Cells(r, 1).Value = False
+                    Else
+                        m_sheetView.Cells(r, 1).Value = True
+                    End If
+                Next
+            End If
+        End If
+        m_sheetView = Nothing
+    End Sub
+
+    Private Sub sprUserList2_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprUserList1.ButtonClicked, sprUserList2.ButtonClicked
+        ' 부서별 사용자 목록의 부서 머리행만 펼치기/접기 (sprUserList1에는 단추 셀이 없다)
+        If e.Row < 0 Then Exit Sub
+        Dim lSpread As FarPoint.Win.Spread.FpSpread = DirectCast(sender, FarPoint.Win.Spread.FpSpread)
+        If lSpread.Name <> sprUserList2.Name Then Exit Sub
+        With sprUserList2.ActiveSheet
+            If e.Column = .Columns("부서").Index Then
+                Dim strDeptCode = Trim(.Cells(e.Row, .Columns("부서코드").Index).Text)
+                If strDeptCode = "" Then Exit Sub
+                Call modChat.subItemChecked(sprUserList2, sprUserList2.ActiveSheetIndex, e.Row, strDeptCode, .Cells(e.Row, e.Column).Value = True)
+            End If
+        End With
+    End Sub
+
     '' 함수 : ComlistOnlineCheck
     '' 용도 : 리스트에 로그인 상태 온라인/오프라인 정보를 표시한다
     '' 기능 : baselist 테이블 bl_myung 필드 시간정보와 computer 테이블을 매칭해서 로그인 상태 판별
@@ -443,6 +498,33 @@ Partial Public Class frmMessenger
 
         Call OnlineStateUpdate(lUsrRID)
 
+    End Sub
+
+    Private Sub Timer1minute_Tick(sender As Object, e As EventArgs) Handles Timer1minute.Tick
+
+        If _formLoadChk = False Then Exit Sub
+        If myCon.State = ConnectionState.Closed Then Exit Sub
+
+        ' 1분 안에 heartbeat를 쓴 컴퓨터를 온라인으로 표시한다.
+        ComlistOnlineCheck()
+
+    End Sub
+
+    Private Sub TsmTrayOpen_Click(sender As Object, e As EventArgs) Handles TsmTrayOpen.Click
+        ' 트레이(또는 "A" 숨김 시작)에서 창을 다시 보인다.
+        Me.ShowInTaskbar = True
+        Me.Opacity = 1
+        Me.Show()
+        Me.WindowState = FormWindowState.Normal
+        Me.Activate()
+    End Sub
+
+    Private Sub TsmLock_Click(sender As Object, e As EventArgs) Handles TsmLock.Click
+        ' 잠금모드: 탭과 채팅창을 숨기고 비밀번호를 받는다 (BtnUnLock 으로 풀린다).
+        TabControlClass1.Visible = False
+        TxtPassword.Text = ""
+        TxtPassword.Focus()
+        ChatFormLock(True)
     End Sub
 
     Private Shared Function Delay(ByVal MS As Integer) As DateTime

@@ -133,6 +133,7 @@ Partial Public Class frmMessenger
 
 
                     ChatAlrimOnOff(UserID, .Cells(e.Row, .Columns("Auto").Index).Value, .Cells(e.Row, .Columns("Groupchat").Index).Value, AlrimYN, ComCheck)
+                    ChatHistoryLoad()
                 End If
 
             End With
@@ -379,6 +380,7 @@ Partial Public Class frmMessenger
                 End If
 
                 ChatAlrimOnOff(UserID, .Cells(.ActiveRowIndex, .Columns("Auto").Index).Value, .Cells(.ActiveRowIndex, .Columns("Groupchat").Index).Value, AlrimYN, ComCheck)
+                ChatHistoryLoad()
 
             End With
         End If
@@ -444,6 +446,7 @@ Partial Public Class frmMessenger
                         Exit For
                     End If
                 Next
+                ChatHistoryLoad()
             End With
 
         End If
@@ -504,6 +507,199 @@ Partial Public Class frmMessenger
             End Select
         End If
 
+
+    End Sub
+
+    '채팅방 목록: 이 컴퓨터의 채팅방, 사용자 로그인이면 사용자의 채팅방도
+    Private Sub ChatHistoryLoad()
+        ChatListLoad(SprComChatlist, LocalComputerRecord.Name, True)
+        If Not ComLogin Then ChatListLoad(SprChatlist, CurrentUserRecord.ID, False)
+    End Sub
+
+    Private Sub ChatListLoad(Spr As FpSpread, UserID As String, ComChatGubun As Boolean)
+
+        Dim SQL As String = " SELECT chu_chlauto, chu_groupgubun, chu_bangname, chu_unread, chu_alrim, chl_name, chl_createid, chl_otherid, "
+        SQL &= vbLf & " (SELECT ch_content FROM chatmessage WHERE ch_chlauto = chu_chlauto AND ch_gubun = chu_gubun AND ch_groupgubun = chu_groupgubun AND ch_dc = '0' ORDER BY ch_auto DESC LIMIT 1) lastchat, "
+        SQL &= vbLf & " (SELECT ch_updatedate FROM chatmessage WHERE ch_chlauto = chu_chlauto AND ch_gubun = chu_gubun AND ch_groupgubun = chu_groupgubun AND ch_dc = '0' ORDER BY ch_auto DESC LIMIT 1) lastdate "
+        SQL &= vbLf & " FROM chatuserinfo INNER JOIN chatlist ON chl_auto = chu_chlauto AND chl_gubun = chu_gubun AND chl_groupgubun = chu_groupgubun AND chl_dc = '0' "
+        SQL &= vbLf & " WHERE chu_userid = @p0 AND chu_gubun = @p1 AND chu_dc = '0' ORDER BY chl_updatedate DESC, chl_auto DESC "
+        Dim dt As DataTable = ChatSelect(SQL, UserID & "", If(ComChatGubun, "1", "0"))
+
+        Spr.SuspendLayout()
+        With Spr.Sheets(0)
+            .RowCount = dt.Rows.Count
+            For i As Integer = 0 To dt.Rows.Count - 1
+                Dim row As DataRow = dt.Rows(i)
+                Dim GroupChat As Boolean = row("chu_groupgubun") = "1"
+                Dim Unread As Integer = Val(row("chu_unread") & "")
+
+                If GroupChat Then '단체방: 내가 바꾼 이름, 없으면 방 이름
+                    .Cells(i, .Columns("채팅방이름").Index).Value = If(Trim(row("chu_bangname") & "") <> "", Trim(row("chu_bangname") & ""), Trim(row("chl_name") & ""))
+                    .Cells(i, .Columns("채팅방이름").Index).Tag = Nothing
+                Else '1:1: 상대방 (사용자 채팅은 Tag에 상대 ID)
+                    Dim OtherID As String = If(row("chl_createid") & "" = UserID, row("chl_otherid") & "", row("chl_createid") & "")
+                    .Cells(i, .Columns("채팅방이름").Index).Value = If(ComChatGubun, OtherID, userNameSeek(OtherID))
+                    .Cells(i, .Columns("채팅방이름").Index).Tag = OtherID
+                End If
+                .Cells(i, .Columns("채팅내용").Index).Value = Split(Trim(row("lastchat") & ""), vbLf)(0)
+                .Cells(i, .Columns("입력시간").Index).Value = row("lastdate") & ""
+
+                If Unread > 0 Then
+                    .Cells(i, .Columns("Unread").Index).CellType = New FarPoint.Win.Spread.CellType.GeneralCellType With {
+                        .BackgroundImage = New FarPoint.Win.Picture(My.Resources.chatnum_bg, FarPoint.Win.RenderStyle.Normal, Color.Empty, 0, FarPoint.Win.HorizontalAlignment.Center, FarPoint.Win.VerticalAlignment.Center)}
+                    .Cells(i, .Columns("Unread").Index).Value = Unread
+                Else
+                    .Cells(i, .Columns("Unread").Index).CellType = Nothing
+                    .Cells(i, .Columns("Unread").Index).Value = ""
+                End If
+
+                .Cells(i, .Columns("Auto").Index).Value = row("chu_chlauto")
+                .Cells(i, .Columns("Groupchat").Index).Value = GroupChat
+                '알림: chu_alrim '0' 이 켜짐
+                .Cells(i, .Columns("알림").Index).Tag = row("chu_alrim") & "" = "0"
+                .Cells(i, .Columns("알림").Index).Value = If(row("chu_alrim") & "" = "0", My.Resources.AlrimOn, My.Resources.AlrimOff)
+
+                .Rows(i).Height = 39
+            Next
+        End With
+        Spr.ResumeLayout()
+        dt.Dispose()
+
+    End Sub
+
+    Private Sub SprChatlist_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles SprChatlist.CellDoubleClick, SprComChatlist.CellDoubleClick
+        '더블클릭한 채팅방 열기 (헤더 제외)
+        If e.ColumnHeader Or e.Row < 0 Then Return
+        CType(sender, FpSpread).Sheets(0).ActiveRowIndex = e.Row
+        채팅방열기ToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub SprComList_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles SprComList.CellDoubleClick, SprComBuseo.CellDoubleClick
+        '컴퓨터 1:1 채팅 (헤더, 부서 행 제외)
+        Dim Spr As FpSpread = sender
+        If e.ColumnHeader Or e.Row < 0 Then Return
+        Dim OtherCom As New ComputerRecord
+        OtherCom.Name = Spr.Sheets(0).Cells(e.Row, If(Spr.Name = SprComList.Name, 2, 3)).Value & ""
+        If OtherCom.Name = "" Then Return
+        ComChattingLoad(False, LocalComputerRecord, OtherCom)
+    End Sub
+
+    Private Sub sprUserList1_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprUserList1.CellDoubleClick, sprUserList2.CellDoubleClick
+        '사용자 1:1 채팅 (헤더, 부서 행 제외)
+        Dim Spr As FpSpread = sender
+        If e.ColumnHeader Or e.Row < 0 Then Return
+        Dim OtherUser As New userRecord
+        With Spr.Sheets(0)
+            OtherUser.ID = Trim(.Cells(e.Row, .Columns("사용자ID").Index).Value & "")
+            OtherUser.Name = Trim(.Cells(e.Row, .Columns("사용자이름").Index).Value & "")
+        End With
+        If OtherUser.ID = "" Then Return
+        UserChattingLoad(False, CurrentUserRecord, OtherUser)
+    End Sub
+
+    '컴퓨터 1:1 채팅창 열기: 있던 방은 다시 쓰고, 열려 있는 창은 앞으로
+    Private Sub ComChattingLoad(GroupChatting As Boolean, LocalCom As ComputerRecord, OtherCom As ComputerRecord)
+        Dim frmchat As New frmChatting
+        Dim Auto As Integer
+        If ChatExistchk(LocalCom.Name, OtherCom.Name, Auto, True) Then frmchat.ChlAuto = Auto
+
+        If Not FormFind(frmchat.ChlAuto & "&" & GroupChatting, "frmChatting", True) Then
+            frmchat.ActiveControl = frmchat.TxtChat
+            frmchat.GroupChatting = GroupChatting
+            frmchat.ComChatGubun = True
+            frmchat.LocalComputerRecord = LocalCom
+            frmchat.OtherComputerRecord = OtherCom
+            frmchat.Show()
+            ChatHistoryLoad()
+        End If
+    End Sub
+
+    '사용자 1:1 채팅창 열기
+    Private Sub UserChattingLoad(GroupChatting As Boolean, LocalUser As userRecord, OtherUser As userRecord)
+        Dim frmchat As New frmChatting
+        Dim Auto As Integer
+        If ChatExistchk(LocalUser.ID, OtherUser.ID, Auto, False) Then frmchat.ChlAuto = Auto
+
+        If Not FormFind(frmchat.ChlAuto & "&" & GroupChatting, "frmChatting", True) Then
+            frmchat.ActiveControl = frmchat.TxtChat
+            frmchat.GroupChatting = GroupChatting
+            frmchat.ComChatGubun = False
+            frmchat.LocalUserRecord = LocalUser
+            frmchat.OtherUserRecord = OtherUser
+            frmchat.Show()
+            ChatHistoryLoad()
+        End If
+    End Sub
+
+    Private Sub BtnInviteChat_Click(sender As Object, e As EventArgs) Handles BtnInviteChat.Click, BtnComInviteChat.Click
+        '새로운 채팅: 대화상대 초대
+        Dim dlg As New frmChatInvitation
+        dlg.ComChatGubun = If(sender Is BtnComInviteChat, True, False)
+        dlg.GroupChatting = False
+        dlg.ExistAuto = 0
+        dlg.CurrentUser = CurrentUserRecord
+        dlg.CurrentComputer = LocalComputerRecord
+        dlg.ShowDialog()
+        dlg = Nothing
+        ChatHistoryLoad()
+    End Sub
+
+    '첨부파일 보관기간(chf_eymd)이 지난 파일 내용 삭제
+    Private Sub ChatFileDelete(UserID As String)
+        ChatExecute(" UPDATE chatfile SET chf_filedata = NULL WHERE chf_user = @p0 AND chf_eymd < @p1 AND chf_filedata IS NOT NULL ", UserID & "", Format(Date.Today, "yyyyMMdd"))
+    End Sub
+
+    Private Sub TimerMessenger_Tick(sender As Object, e As EventArgs) Handles TimerMessenger.Tick
+
+        If _formLoadChk = False Then Exit Sub
+        '끊긴 연결은 다시 연다
+        If Not ConnectionCheck(TimerMessenger) Then Exit Sub
+
+        Dim UserID As String = If(ComLogin, LocalComputerRecord.Name, CurrentUserRecord.ID)
+        Dim Gubun As String = If(ComLogin, "1", "0")
+
+        '채팅 목록: 안읽은 수가 바뀌면, 아니어도 10번(30초)마다 새로 읽는다
+        Dim dt As DataTable = ChatSelect(" SELECT IFNULL(SUM(chu_unread), 0) FROM chatuserinfo WHERE chu_dc = '0' AND ((chu_userid = @p0 AND chu_gubun = '1') OR (chu_userid = @p1 AND chu_gubun = '0')) ",
+                                         LocalComputerRecord.Name & "", If(ComLogin, "", CurrentUserRecord.ID & ""))
+        Dim UnreadCount As Integer = Val(dt.Rows(0)(0) & "")
+        _unreadTime += 1
+        If UnreadCount <> _preUnreadCount Or _unreadTime >= 10 Then
+            _preUnreadCount = UnreadCount
+            _unreadTime = 0
+            ChatHistoryLoad()
+        End If
+
+        '채팅 알림: ChatSave 가 chu_alrimform = '1' 로 표시한 방
+        dt = ChatSelect(" SELECT chu_chlauto, chu_groupgubun FROM chatuserinfo WHERE chu_userid = @p0 AND chu_gubun = @p1 AND chu_alrimform = '1' AND chu_dc = '0' ORDER BY chu_chlauto ", UserID & "", Gubun)
+        Dim AlrimOn As Boolean = If(ComLogin, BtnComAllAlrim.Tag, BtnAllAlrim.Tag)
+        Dim MySet As New My.MySettings
+        For Each row As DataRow In dt.Rows
+            If AlrimOn Then
+                '한 번에 하나 (여러 알림 설정이면 위로 쌓는다)
+                If Not MySet.AlertMultiple AndAlso m_AlertOnLoad IsNot Nothing AndAlso Not m_AlertOnLoad.IsDisposed Then m_AlertOnLoad.Close()
+                Dim Shown As Integer = If(MySet.AlertMultiple, Application.OpenForms.OfType(Of AlertChat)().Count(Function(f) f.Visible), 0)
+                m_AlertOnLoad = New AlertChat(Me)
+                Dim lScreen As Rectangle = Screen.GetWorkingArea(Me)
+                With m_AlertOnLoad
+                    .Location = New Point(lScreen.Right - .Width, lScreen.Bottom - .Height * (Shown + 1))
+                    .AutoClose = True
+                    .AutoCloseTimeOut = 5
+                    .AlertAnimation = DevComponents.DotNetBar.eAlertAnimation.BottomToTop
+                    .AlertAnimationDuration = 300
+                    ' AlertChat 과 frmChatting 이 읽는 형식: 방번호&단체여부 (예: 12&False)
+                    .Tag = row("chu_chlauto") & "&" & (row("chu_groupgubun") = "1")
+                    .Show(False)
+                End With
+            End If
+            ChatExecute(" UPDATE chatuserinfo SET chu_alrimform = '0' WHERE chu_userid = @p0 AND chu_gubun = @p1 AND chu_chlauto = @p2 AND chu_groupgubun = @p3 AND chu_dc = '0' ",
+                        UserID & "", Gubun, row("chu_chlauto"), row("chu_groupgubun"))
+        Next
+        dt.Dispose()
+
+        '메모 알림
+        Dim MemoGubun As Boolean
+        Dim MemoAuto As Integer
+        If MemoAlrimChk(LocalComputerRecord.Name, MemoGubun, MemoAuto) Then ShowLoadMemoAlert(MemoGubun, MemoAuto)
 
     End Sub
 

@@ -114,10 +114,10 @@ Partial Public Class frmMessenger
                 ' Only the first 8 characters of bd_indate are used, read as a number and shown as
                 ' dotted groups, e.g. "12345678..." becomes "1234.56.78.". A non-numeric value
                 ' gives 0 and shows "0000.00.00.".
-                lBdYmd = Replace(Format(Val(Left(Trim(lTable.Rows(lRowsNo)("bd_indate") & ""), 8)), "0000-00-00-"), "-", ".")
+                lBdYmd = Replace(Format(Val(Strings.Left(Trim(lTable.Rows(lRowsNo)("bd_indate") & ""), 8)), "0000-00-00-"), "-", ".")
 
                 If lBdContent.Length > 35 Then
-                    lBdContent = Left(lBdContent, 35) & "..."
+                    lBdContent = Strings.Left(lBdContent, 35) & "..."
                 End If
 
                 .Cells(lRowsNo, .Columns("작성내용").Index).Value = lBdContent
@@ -197,7 +197,7 @@ Partial Public Class frmMessenger
 
         ' The department code is the first two characters of computer_bigo. It is matched against
         ' kt codes that start with '18' and have it in positions 3 and 4.
-        BuseoCode = Left(lTable.Rows(0)("computer_bigo"), 2)
+        BuseoCode = Strings.Left(lTable.Rows(0)("computer_bigo"), 2)
 
         Dim lSql2 As String
         Dim lTable2 As DataTable
@@ -309,6 +309,7 @@ Partial Public Class frmMessenger
         ' The grid reloads only when the dialog reports a change.
         If tForm.MemoModificate Then
             MemoLoad(IIf(lGongtongGubun, SprGongtongMemo, SprBuseoMemo), lGongtongGubun, IIf(lGongtongGubun, "0", lBdBuseo))
+            MemoAlrimRegi(LocalComputerRecord.Name, lGongtongGubun, tForm.BdAuto)
         End If
     End Sub
 
@@ -381,7 +382,7 @@ Partial Public Class frmMessenger
             lBu = If(iBdBu = "00", True, False)
 
             If ModifyDelButton Then
-                MemoModification(lBu, iBdAuto, iBdBu, iBdUserId, lAuth)
+                If Not modChat.FormFind(iBdAuto, "frmMemoWrite", True) Then MemoModification(lBu, iBdAuto, iBdBu, iBdUserId, lAuth)
             Else
                 ' A notice can be deleted only by the computer that wrote it.
                 If LocalComputerRecord.Name = iBdUserId Then
@@ -432,6 +433,7 @@ Partial Public Class frmMessenger
         ' The open editor carries its notice number in Tag. The double-click path checks for an
         ' open frmMemoWrite with that number before opening another.
         lMemoWrite.Tag = Auto
+        AddHandler lMemoWrite.FormClosed, Sub() If lMemoWrite.MemoModificate Then MemoLoad(IIf(GongTongGubun, SprGongtongMemo, SprBuseoMemo), GongTongGubun, BuSeo)
         ' The editor is modeless, unlike the write dialog, so several notices can be open at once.
         lMemoWrite.Show()
 
@@ -440,14 +442,14 @@ Partial Public Class frmMessenger
 
     End Sub
 
-    Private Sub MemoAlrimRegi(ByVal lUsrRID As String, ByVal MemoGubun As Boolean)
+    Private Sub MemoAlrimRegi(ByVal lUsrRID As String, ByVal MemoGubun As Boolean, ByVal MemoAuto As Integer)
 
         Dim lSql As String
 
         If MemoGubun Then
             ' For a shared notice, every CLICKTALK entry with bl_etc4 'Y' except the writer gets
-            ' bl_etc1 flagged. That is one statement for all recipients.
-            lSql = " UPDATE baselist SET bl_etc1 = 'Y' WHERE bl_gubun = 'CLICKTALK' AND bl_code <> '" & MySqlHelper.EscapeString(lUsrRID & "") & "' AND bl_etc4 = 'Y' "
+            ' the notice number in bl_etc1. That is one statement for all recipients.
+            lSql = " UPDATE baselist SET bl_etc1 = '" & MemoAuto & "' WHERE bl_gubun = 'CLICKTALK' AND bl_code <> '" & MySqlHelper.EscapeString(lUsrRID & "") & "' AND bl_etc4 = 'Y' "
             My_EXECUTE(myCon, lSql, WSREC.DBDir)
         Else
 
@@ -460,7 +462,7 @@ Partial Public Class frmMessenger
             BuseoChk(lUserId, lBdBuseoCode, lBuseoName)
 
             lSql = " SELECT * FROM baselist AS B INNER JOIN computer AS C ON "
-            lSql = lSql & vbLf & " B.bl_code = C.computer_name AND (SELECT LEFT(C.computer_bigo, 2) = '" & MySqlHelper.EscapeString(lBdBuseoCode & "") & "') AND B.bl_gubun = 'CLICKTALK' AND B.bl_etc4 = 'Y' "
+            lSql = lSql & vbLf & " B.bl_code = C.computer_name AND (SELECT LEFT(C.computer_bigo, 2) = '" & MySqlHelper.EscapeString(lBdBuseoCode & "") & "') AND B.bl_gubun = 'CLICKTALK' AND B.bl_etc5 = 'Y' "
 
             Dim lTable As DataTable
 
@@ -480,7 +482,7 @@ Partial Public Class frmMessenger
                 lUsers(i) = lTable.Rows(i)("bl_code")
                 ' The writer is skipped so they get no alert for their own notice.
                 If lUsers(i) <> lUsrRID Then
-                    lMemoSql = " UPDATE baselist SET bl_etc2 = 'Y' WHERE bl_gubun = 'CLICKTALK' AND bl_code = '" & MySqlHelper.EscapeString(lUsers(i) & "") & "' AND bl_etc4 = 'Y' "
+                    lMemoSql = " UPDATE baselist SET bl_etc2 = '" & MemoAuto & "' WHERE bl_gubun = 'CLICKTALK' AND bl_code = '" & MySqlHelper.EscapeString(lUsers(i) & "") & "' AND bl_etc5 = 'Y' "
                     My_EXECUTE(myCon, lMemoSql, WSREC.DBDir)
                 End If
             Next

@@ -39,9 +39,25 @@ Namespace Global.DevComponents.DotNetBar
 
     Public Overloads Sub Show(balloonFocus As Boolean)
       _showWithoutFocus = Not balloonFocus
+      Dim focused As Control = If(balloonFocus, Nothing, FocusedControl())
       Show()
       _showWithoutFocus = False
+      ' Mono focuses every form it shows, so the focus is handed back.
+      If focused IsNot Nothing AndAlso Not focused.IsDisposed AndAlso Not focused.Focused Then focused.Focus()
     End Sub
+
+    Private Function FocusedControl() As Control
+      For Each form As Form In Application.OpenForms
+        If form IsNot Me AndAlso form.ContainsFocus Then
+          Dim focused As Control = form
+          While TypeOf focused Is ContainerControl AndAlso CType(focused, ContainerControl).ActiveControl IsNot Nothing
+            focused = CType(focused, ContainerControl).ActiveControl
+          End While
+          Return focused
+        End If
+      Next
+      Return Nothing
+    End Function
 
     Public Sub HideBalloon()
       Hide()

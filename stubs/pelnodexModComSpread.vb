@@ -38,14 +38,22 @@ Namespace Global.pelnodexModComSpread
             Next
         End Sub
 
-        ' Sorts the rows of the active sheet by the clicked column, ascending on the first click
-        ' and descending on the next (shown by the column's SortIndicator). Numbers are compared
-        ' as numbers, other text as text; rows keep their cells, tags, heights and visibility.
+        Private ReadOnly lastSort As New System.Runtime.CompilerServices.ConditionalWeakTable(Of SheetView, String)
+
+        ' Sorts the rows of the active sheet by the clicked column, ascending on the first click and
+        ' descending on the next click on the same column (also shown by the column's SortIndicator).
+        ' Numbers are compared as numbers, other text as text; rows keep their cells, tags, heights
+        ' and visibility.
         Public Sub SpreadSort(ByVal spread As FpSpread, ByVal e As CellClickEventArgs)
-            Dim sh As SheetView = If(spread.ActiveSheet, spread.Sheets(0))
+            Dim sh As SheetView = spread.ActiveSheet
             If sh Is Nothing OrElse e.Column < 0 OrElse e.Column >= sh.ColumnCount OrElse sh.RowCount < 2 Then Exit Sub
 
-            Dim asc As Boolean = sh.Columns(e.Column).SortIndicator <> FarPoint.Win.Spread.Model.SortIndicator.Ascending
+            ' Ascending unless the last sort of this sheet was ascending on the same column.
+            Dim last As String = Nothing
+            lastSort.TryGetValue(sh, last)
+            Dim asc As Boolean = last <> e.Column & "A"
+            lastSort.Remove(sh)
+            lastSort.Add(sh, e.Column & If(asc, "A", "D"))
             For c As Integer = 0 To sh.ColumnCount - 1
                 sh.Columns(c).SortIndicator = FarPoint.Win.Spread.Model.SortIndicator.None
             Next
@@ -66,7 +74,6 @@ Namespace Global.pelnodexModComSpread
                     Dim sc As New SavedCell
                     sc.CellType = cl.CellType
                     sc.Value = cl.Value
-                    sc.Text = cl.Text
                     sc.Tag = cl.Tag
                     sc.BackColor = cl.BackColor
                     sc.ForeColor = cl.ForeColor
@@ -99,12 +106,11 @@ Namespace Global.pelnodexModComSpread
                     Dim sc As SavedCell = sr.Cells(c)
                     cl.CellType = sc.CellType
                     cl.Value = sc.Value
-                    If sc.Value Is Nothing Then cl.Text = sc.Text
                     cl.Tag = sc.Tag
                     cl.BackColor = sc.BackColor
                     cl.ForeColor = sc.ForeColor
                     cl.Font = sc.Font
-                    cl.Locked = sc.Locked
+                    cl.Locked = sc.Locked OrElse sh.Columns(c).Locked    ' an unset cell reads False: keep the column's lock
                     cl.HorizontalAlignment = sc.HAlign
                     cl.VerticalAlignment = sc.VAlign
                     cl.ColumnSpan = sc.ColumnSpan
@@ -128,7 +134,6 @@ Namespace Global.pelnodexModComSpread
         Private Class SavedCell
             Public CellType As FarPoint.Win.Spread.CellType.ICellType
             Public Value As Object
-            Public Text As String
             Public Tag As Object
             Public BackColor, ForeColor As Color
             Public Font As Font

@@ -392,7 +392,7 @@ Namespace Global.pelnodexModCommon
 
         ' Sets a row of the active sheet to its preferred height plus extra pixels.
         Public Sub SetPreferHeight(ByVal spread As FarPoint.Win.Spread.FpSpread, ByVal row As Integer, Optional ByVal extra As Integer = 0)
-            Dim sh As FarPoint.Win.Spread.SheetView = If(spread.ActiveSheet, spread.Sheets(0))
+            Dim sh As FarPoint.Win.Spread.SheetView = spread.ActiveSheet
             If sh Is Nothing OrElse row < 0 OrElse row >= sh.RowCount Then Exit Sub
             sh.SetRowHeight(row, CInt(Math.Ceiling(sh.GetPreferredRowHeight(row))) + extra)
         End Sub
