@@ -24,6 +24,6 @@ Public Class TabControlClass
     ''' </summary>
     Protected Overrides Sub OnControlRemoved(e As ControlEventArgs)
         MyBase.OnControlRemoved(e)
-        If SelectedTab IsNot Nothing Then SelectedTab.Visible = True
+        If SelectedTab IsNot Nothing Then SelectedTab.Show()
     End Sub
 End Class

@@ -130,6 +130,8 @@ Partial Public Class frmChatting
         Me.Tag = ChlAuto & "&" & GroupChatting
         Me.Text = lblUsername.Text & "-대화창"
 
+        ' The first look for new messages is taken now, so none sent after the window opened is missed.
+        Call ChatUpdate(ChlAuto, GroupChatting, _localUserId, ComChatGubun, False)
         TimerChat.Interval = 1000
         TimerChat.Start()
         Call FormFocusChange(True, GroupChatting, ComChatGubun)

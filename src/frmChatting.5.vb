@@ -5,6 +5,8 @@ Imports pelnodexModCommon
 Partial Public Class frmChatting
     Inherits DevComponents.DotNetBar.OfficeForm
 
+    Private EmptyStartAuto As Integer             '빈 화면에서 받기 시작할 메시지 번호
+
     ''' <summary>
     ''' Appends new messages of conversation Chlauto to SprChat. Own messages go on the "내채팅" side
     ''' and others appear under their names in "상대채팅", with times, unread counts, reply quotes and
@@ -37,29 +39,17 @@ Partial Public Class frmChatting
         ' GetLastNonEmptyRow returns -1 when column 1 has no content, meaning nothing is shown
         ' yet.
         If lRecChk = -1 Then
-            Dim lTSQL As String = " SELECT count(*) AS Cnt FROM chatmessage WHERE ch_chlauto = " & Chlauto & " "
-            lTSQL = lTSQL & " AND ch_gubun = '" & lChatGB & "' AND ch_groupgubun = '" & lGB & "' AND ch_dc = '0' "
-            Dim lDbTmp As DataTable
-            lDbTmp = My_SELECT(myCon, lTSQL, WSREC.DBDir)
-            ' On an empty grid the starting id is the table's AUTO_INCREMENT value. It is read
-            ' only when the conversation has at least one message with ch_dc '0'; otherwise lRec
-            ' stays 0 and the fetch is skipped.
-            If lDbTmp.Rows.Count <> 0 Then
-                If lDbTmp.Rows(0)("Cnt") <> 0 Then
-                    Dim lTSQL1 As String = " SELECT AUTO_INCREMENT AS lastauto FROM INFORMATION_SCHEMA.TABLES "
-                    lTSQL1 = lTSQL1 & " WHERE TABLE_NAME = 'chatmessage' AND TABLE_SCHEMA = 'cs2002' "
-                    Dim lDbTmp1 As DataTable
-                    lDbTmp1 = My_SELECT(myCon, lTSQL1, WSREC.DBDir)
-                    lRec = lDbTmp1.Rows(0)("lastauto")
-                    lDbTmp1.Dispose()
-                Else
-                    lRec = 0
-                End If
-            Else
-                lRec = 0
+            ' On an empty grid the starting id is the table's AUTO_INCREMENT value, read once, so
+            ' every message that arrives after the window first looked is fetched.
+            If EmptyStartAuto = 0 Then
+                Dim lTSQL1 As String = " SELECT AUTO_INCREMENT AS lastauto FROM INFORMATION_SCHEMA.TABLES "
+                lTSQL1 = lTSQL1 & " WHERE TABLE_NAME = 'chatmessage' AND TABLE_SCHEMA = 'cs2002' "
+                Dim lDbTmp1 As DataTable
+                lDbTmp1 = My_SELECT(myCon, lTSQL1, WSREC.DBDir)
+                EmptyStartAuto = lDbTmp1.Rows(0)("lastauto")
+                lDbTmp1.Dispose()
             End If
-            lDbTmp.Dispose()
-            lDbTmp = Nothing
+            lRec = EmptyStartAuto
         Else
             ' The Auto cell on the last row used in column 1 is where incremental loading resumes.
             ' Every written bubble stores its ch_auto there. If that cell is empty, the value
@@ -74,9 +64,9 @@ Partial Public Class frmChatting
             lSQL = lSQL & vbLf & " ON ch_auto = chr_chauto "
             lSQL = lSQL & vbLf & " WHERE ch_chlauto = " & Chlauto
             lSQL = lSQL & vbLf & " AND chr_leave <> '1' "
-            ' On an empty grid only the message whose id equals lRec is fetched. Otherwise every
-            ' message with a larger id than the last one shown is fetched.
-            lSQL = lSQL & vbLf & If(lRecChk = -1, " AND ch_auto = ", " AND ch_auto > ") & lRec
+            ' On an empty grid the messages from lRec on are fetched. Otherwise every message with
+            ' a larger id than the last one shown is fetched.
+            lSQL = lSQL & vbLf & If(lRecChk = -1, " AND ch_auto >= ", " AND ch_auto > ") & lRec
             lSQL = lSQL & vbLf & " AND ch_groupgubun = '" & lGB & "' "
             lSQL = lSQL & vbLf & " AND chr_groupgubun = '" & lGB & "' "
             lSQL = lSQL & vbLf & " AND ch_gubun = '" & lChatGB & "' "

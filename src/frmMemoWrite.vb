@@ -17,8 +17,16 @@ Public Class frmMemoWrite
     Friend MemoWriter As String = ""            'bd_userid
     Friend MemoYmd As String = ""               'bd_ymd
 
+    Private lRtf As String
+
+    ' Mono 의 RichTextBox 는 핸들을 만들 때 서식을 잃는다: 호출한 쪽이 넣은 Rtf 를 받아 두었다가 Load 에서 다시 넣는다.
+    Private Sub frmMemoWrite_HandleCreated(sender As Object, e As EventArgs) Handles Me.HandleCreated
+        lRtf = MemoRtf()
+    End Sub
+
     Private Sub frmMemoWrite_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        RtbMemo.Rtf = lRtf
         Me.Text = If(GongtongGubun, "공통메모", "부서메모") & If(MemoWrite, " 작성", " - " & MemoWriter & " (" & MemoYmd & ")")
 
         ' 작성자가 아니면 읽기만 한다.
@@ -82,9 +90,11 @@ Public Class frmMemoWrite
 
     End Sub
 
-    ' Mono 의 RichTextBox 는 한글처럼 &HFF 를 넘는 글자를 \'XXXX 로 써서 다시 읽지 못한다: RTF 의 \uN? 으로 바꾼다.
+    ' Mono 의 RichTextBox 는 한글처럼 &HFF 를 넘는 글자를 \'XXXX 로 써서 다시 읽지 못하고, 끝에 \par 를 붙여 읽을 때마다
+    ' 줄이 하나씩 는다: 글자는 RTF 의 \uN? 으로 바꾸고 마지막 \par 는 뺀다.
     Private Function MemoRtf() As String
-        Return Regex.Replace(RtbMemo.Rtf, "\\'([0-9A-F]{4})", Function(m) "\u" & ((Convert.ToInt32(m.Groups(1).Value, 16) Xor &H8000) - &H8000) & "?")
+        Dim lText As String = Regex.Replace(RtbMemo.Rtf, "\\'([0-9A-F]{4})", Function(m) "\u" & ((Convert.ToInt32(m.Groups(1).Value, 16) Xor &H8000) - &H8000) & "?")
+        Return Regex.Replace(lText, "\\par\s*}\s*$", "}")
     End Function
 
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click

@@ -270,6 +270,7 @@ Partial Public Class frmMessenger
                 End If
             End If
         End With
+        ChatHistoryLoad()
     End Sub
 
 

@@ -59,7 +59,7 @@ Public Class AlertTests
             Dim room = CInt(TestDb.Rows("SELECT chl_auto FROM chatlist")(0)(0))
             Assert.Equal(room & "&False", alert.Tag)
             Assert.Contains("COM-B", alert.LblText.Text)
-            Assert.Contains("오늘 오후 세시에 회의실에서 만..", alert.LblText.Text)
+            Assert.Contains("오늘 오후 세시에 회의실에서..", alert.LblText.Text)
             Assert.Equal("0", TestDb.Rows("SELECT chu_alrimform FROM chatuserinfo WHERE chu_userid = '" & ChatListTests.Local & "'")(0)(0))
 
             ChatListTests.MouseAt(alert.LblText, New Point(90, 40))

@@ -71,6 +71,15 @@ Public Class ChatListTests
         TestDb.Pump(300)
     End Sub
 
+    ''' <summary>A real key press (xdotool) in the control, after a click into it.</summary>
+    Friend Shared Sub KeyPress(c As Control, key As String)
+        MouseAt(c, New Point(c.Width - 5, c.Height \ 2))
+        Using pr = Process.Start(New ProcessStartInfo("xdotool", "key " & key) With {.UseShellExecute = False})
+            pr.WaitForExit()
+        End Using
+        TestDb.Pump(300)
+    End Sub
+
     ''' <summary>A point inside a grid cell as the grid lays it out (row -1: the column header above it).</summary>
     Friend Shared Function CellPoint(spr As FpSpread, row As Integer, col As Integer) As Point
         Dim dataRow = row
@@ -220,10 +229,8 @@ Public Class ChatListTests
             OnDialog(loaded,
                 Sub(dlg As frmChatInvitation)
                     ' Search
-                    dlg.TxtUserSearch.Focus()
                     dlg.TxtUserSearch.Text = "COM-B"
-                    SendKeys.SendWait("{ENTER}")
-                    TestDb.Pump(200)
+                    KeyPress(dlg.TxtUserSearch, "Return")
                     seen.Add("search:" & dlg.SprUserlist.Sheets(0).RowCount & ":" & dlg.SprUserlist.Sheets(0).Cells(0, 1).Value)
                     ' Check COM-B, add it, remove it with its button: an empty list cannot be confirmed.
                     dlg.SprUserlist.Sheets(0).Cells(0, 0).Value = True
@@ -282,6 +289,20 @@ Public Class ChatListTests
             Assert.Equal(0, TestDb.Rows("SELECT * FROM chatuserinfo WHERE chu_chlauto = 5 AND chu_dc = '0' AND chu_userid = '" & Local & "'").Count)
             Assert.Equal(1, spr.Sheets(0).RowCount)
             Assert.Equal(6, CInt(Cell(spr, 0, "Auto")))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StartClearsMyExpiredAttachmentsOnly()
+        Dim today = Format(Date.Today, "yyyyMMdd")
+        Dim yesterday = Format(Date.Today.AddDays(-1), "yyyyMMdd")
+        ChatExecute("INSERT INTO chatfile (chf_auto, chf_eymd, chf_user, chf_filedata, chf_filename) VALUES " &
+                    "(1, @p1, @p0, 'x', 'old'), (2, @p2, @p0, 'x', 'today'), (3, @p1, 'COM-B', 'x', 'theirs')", Local, yesterday, today)
+        OpenMessenger()
+        Try
+            Assert.Equal({"1:True", "2:False", "3:False"}, TestDb.Rows("SELECT chf_auto, chf_filedata IS NULL FROM chatfile ORDER BY chf_auto").Cast(Of DataRow).Select(Function(r) r(0) & ":" & CBool(r(1))).ToArray())
         Finally
             CloseAll()
         End Try

@@ -29,7 +29,7 @@ Public Class MemoTests
                     "(2, '0', '00', '내 공지', @p1, @p0, '본인', '20260103', '20260103100000', '0'), " &
                     "(3, '0', '00', '지운 공지', '{\rtf1 x}', 'COM-B', '김', '20260104', '20260104100000', '1'), " &
                     "(4, '1', '01', '부서 공지', '{\rtf1 부서 공지}', 'COM-B', '김', '20260105', '20260105100000', '0'), " &
-                    "(5, '1', '02', '다른 부서', '{\rtf1 y}', 'COM-C', '이', '20260106', '20260106100000', '0')", Local, "{\rtf1\ansi{\fonttbl{\f0 Gulim;}}\f0 \u-20300? \u-21259?\u-13888?\par}")
+                    "(5, '1', '02', '다른 부서', '{\rtf1 y}', 'COM-C', '이', '20260106', '20260106100000', '0')", Local, "{\rtf1\ansi{\fonttbl{\f0 Gulim;}}\f0\b \u-20300?\b0  \u-21259?\u-13888?}")
     End Sub
 
     Private Shared Function Cell(spr As FpSpread, row As Integer, column As String) As Object
@@ -121,7 +121,7 @@ Public Class MemoTests
             Assert.Equal("00", Board(auto, "bd_bu"))
             Assert.Equal("점심 메뉴 공지" & vbLf & "둘째 줄", Board(auto, "bd_content"))
             Assert.Contains("\b", Board(auto, "bd_rtf"))
-            Assert.Equal("점심 메뉴 공지" & vbLf & "둘째 줄", New RichTextBox With {.Rtf = Board(auto, "bd_rtf")}.Text.TrimEnd())
+            Assert.Equal("점심 메뉴 공지" & vbLf & "둘째 줄", New RichTextBox With {.Rtf = Board(auto, "bd_rtf")}.Text)
             Assert.Equal(Local, Board(auto, "bd_userid"))
             Assert.Equal("본인", Board(auto, "bd_username"))
             Assert.Equal(Format(Date.Today, "yyyyMMdd"), Board(auto, "bd_ymd"))
@@ -164,7 +164,9 @@ Public Class MemoTests
             ChatListTests.GridDoubleClick(spr, 0, 1)
             Dim w = MemoWindows().Single()
             Assert.Equal(2, CInt(w.Tag))
-            Assert.Equal("내 공지", w.RtbMemo.Text.TrimEnd())
+            Assert.Equal("내 공지", w.RtbMemo.Text)
+            w.RtbMemo.Select(0, 1)
+            Assert.True(w.RtbMemo.SelectionFont.Bold)
             Assert.False(w.RtbMemo.ReadOnly)
             w.RtbMemo.Text = "고친 공지"
             w.BtnSave.PerformClick()

@@ -1,4 +1,3 @@
-Imports System.Collections.Specialized
 Imports System.Configuration
 Imports System.Reflection
 Imports pelnodexModCommon.modCommon
@@ -36,25 +35,33 @@ Public Class MessengerTests
     End Sub
 
     Private Shared Sub TypeEnter(box As Control, text As String)
-        box.Focus()
+        ChatListTests.MouseAt(box, New Point(box.Width \ 2, box.Height \ 2))
         box.Text = text
-        SendKeys.SendWait("{ENTER}")
-        TestDb.Pump(200)
+        Process.Start(New ProcessStartInfo("xdotool", "key Return") With {.UseShellExecute = False}).WaitForExit()
+        TestDb.Pump(300)
+    End Sub
+
+    ''' <summary>
+    ''' Changes the database port that DbConLoad2 reads (in the configuration Mono keeps loaded,
+    ''' since its RefreshSection reloads nothing).
+    ''' </summary>
+    Private Shared Sub SetPort(port As String)
+        Dim system = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim cfg = DirectCast(system.GetType().GetField("cfg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(system), Configuration)
+        cfg.AppSettings.Settings("DbPort").Value = port
     End Sub
 
     <Fact>
     Public Sub StartWaitsForTheDatabaseThenShowsItsTitle()
         ' The database is down for this copy: its configured port answers nothing.
-        Dim cfg As NameValueCollection = ConfigurationManager.AppSettings
-        GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(cfg, False)
-        Dim port = cfg("DbPort")
-        cfg("DbPort") = "1"
+        Dim port = ConfigurationManager.AppSettings("DbPort")
+        SetPort("1")
         myCon.Close()
         Dim upAt As Date
         Dim dbUp As New Timer With {.Interval = 2000}
         AddHandler dbUp.Tick, Sub()
                                   dbUp.Stop()
-                                  cfg("DbPort") = port
+                                  SetPort(port)
                                   upAt = Date.Now
                               End Sub
         dbUp.Start()
@@ -69,7 +76,7 @@ Public Class MessengerTests
             Assert.Equal("CLICKTALK  【 컴퓨터이름-" & Local & "(" & COMIP & ") 】 부서 - 01 원무과", f.Text)
             Assert.Equal(3, f.SprComList.Sheets(0).RowCount)
         Finally
-            cfg("DbPort") = port
+            SetPort(port)
             f.Close()
         End Try
     End Sub
@@ -150,7 +157,7 @@ Public Class MessengerTests
     Public Sub RegisteringThisComputerSavesItForTheOthersLists()
         ChatExecute("DELETE FROM computer WHERE computer_name = @p0", Local)
         Dim f = ChatListTests.OpenMessenger()
-        Dim comName = COMNAME
+        Dim savedName = COMNAME
         Try
             Dim dialogTimer As New Timer With {.Interval = 200}
             AddHandler dialogTimer.Tick,
@@ -180,7 +187,7 @@ Public Class MessengerTests
             Assert.Equal(Local, Cell(f.SprComList, 0, 2))
             Assert.Equal("간호부", Cell(f.SprComList, 0, 4))
         Finally
-            COMNAME = comName
+            COMNAME = savedName
             ChatListTests.CloseAll()
         End Try
     End Sub
@@ -192,6 +199,7 @@ Public Class MessengerTests
             ' User mode: the friends tab is there.
             f.ComLogin = False
             f.TabControlClass1.TabPages.Insert(0, f.TabPage1)
+            f.TabControlClass1.SelectedIndex = 1
             f.TabControlClass1.SelectedIndex = 0
             TestDb.Pump(200)
 
@@ -291,11 +299,11 @@ Public Class MessengerTests
 
     <Fact>
     Public Sub SettingsAreSavedAtOnceAndReadBack()
-        Dim saved As New My.MySettings
+        Dim saved As New renmeNo.My.MySettings
         Dim keep = {saved.AlertSoundChat, saved.AlertSoundMemo, saved.AlertChat, saved.AlertMultiple}
         Dim f = ChatListTests.OpenMessenger()
         Try
-            Dim s As New My.MySettings With {.AlertSoundChat = False, .AlertSoundMemo = False, .AlertChat = False, .AlertMultiple = False}
+            Dim s As New renmeNo.My.MySettings With {.AlertSoundChat = False, .AlertSoundMemo = False, .AlertChat = False, .AlertMultiple = False}
             s.Save()
 
             f.CmsTrayIcon.Items("tsmSetting").PerformClick()
@@ -304,7 +312,7 @@ Public Class MessengerTests
             Assert.False(dlg.ChkChatAlert.Checked Or dlg.ChkMemoAlert.Checked Or dlg.ChkAlertChatMsg.Checked Or dlg.ChkMultipleAlert.Checked)
             dlg.ChkChatAlert.Checked = True
             dlg.ChkAlertChatMsg.Checked = True
-            s = New My.MySettings
+            s = New renmeNo.My.MySettings
             Assert.Equal({True, False, True, False}, {s.AlertSoundChat, s.AlertSoundMemo, s.AlertChat, s.AlertMultiple})
             dlg.btnClose.PerformClick()
 
@@ -314,7 +322,7 @@ Public Class MessengerTests
             Assert.Equal({True, False, True, False}, {dlg.ChkChatAlert.Checked, dlg.ChkMemoAlert.Checked, dlg.ChkAlertChatMsg.Checked, dlg.ChkMultipleAlert.Checked})
         Finally
             ChatListTests.CloseAll()
-            Dim s As New My.MySettings With {.AlertSoundChat = keep(0), .AlertSoundMemo = keep(1), .AlertChat = keep(2), .AlertMultiple = keep(3)}
+            Dim s As New renmeNo.My.MySettings With {.AlertSoundChat = keep(0), .AlertSoundMemo = keep(1), .AlertChat = keep(2), .AlertMultiple = keep(3)}
             s.Save()
         End Try
     End Sub
@@ -334,14 +342,14 @@ Public Class MessengerTests
             f = ChatListTests.OpenMessenger()
             Assert.Equal(New Size(700, 900), f.Size)
             clear.RaiseClick()
-            Assert.Null(New My.MySettings().SizeSetting)
+            Assert.Null(New renmeNo.My.MySettings().SizeSetting)
             ChatListTests.CloseAll()
 
             f = ChatListTests.OpenMessenger()
             Assert.Equal(defaultSize, f.Size)
         Finally
             ChatListTests.CloseAll()
-            Dim s As New My.MySettings With {.SizeSetting = Nothing}
+            Dim s As New renmeNo.My.MySettings With {.SizeSetting = Nothing}
             s.Save()
         End Try
     End Sub
