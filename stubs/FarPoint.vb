@@ -57,7 +57,7 @@ Namespace Global.FarPoint.Win.Spread
     End Sub
 
     ''' <summary>
-    ''' Builds one sheet from a resource string: one column per line as "tag|label|width" (width optional). Each such
+    ''' Builds one sheet from a resource string: one column per line as "tag|label|width|visible" (width and visible optional). Each such
     ''' column gets a wrapping text cell type. Nothing (or an empty string) gives one empty sheet.
     ''' </summary>
     Public Sub New(legacy As LegacyBehaviors, controls As Object)
@@ -72,6 +72,7 @@ Namespace Global.FarPoint.Win.Spread
           .Tag = f(0).Trim()
           .Label = f(1).Trim()
           If f.Length > 2 AndAlso Val(f(2)) > 0 Then .Width = CSng(Val(f(2)))
+          If f.Length > 3 Then .Visible = CBool(f(3).Trim())
           .CellType = New TextCellType With {.Multiline = True, .WordWrap = True}
         End With
       Next

@@ -116,7 +116,7 @@ Public Class ChatWindowTests
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     Dim all = AllControls(f)
-                    Dim combo = all.OfType(Of ComboBox).FirstOrDefault()
+                    Dim combo = all.OfType(Of ComboBox).FirstOrDefault(Function(cb) cb.DropDownStyle <> ComboBoxStyle.DropDownList)
                     Dim ok = all.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save")
                     If combo IsNot Nothing AndAlso ok IsNot Nothing AndAlso f.Visible Then
                         timer.Stop()
@@ -311,11 +311,10 @@ Public Class ChatWindowTests
             timer.Stop()
         End Try
         TestDb.Pump(300)
-        Dim room = Application.OpenForms.OfType(Of frmChatting).FirstOrDefault()
+        Dim room = Application.OpenForms.OfType(Of frmChatting).FirstOrDefault(Function(f) f IsNot a AndAlso f.ChlAuto = auto)
         Try
             Assert.True(a.IsDisposed OrElse Not a.Visible)
             Assert.NotNull(room)
-            Assert.Equal(auto, room.ChlAuto)
             Assert.Equal("1", Value("SELECT COUNT(*) FROM chatuserinfo WHERE chu_userid = 'COM-D' AND chu_chlauto = " & auto & " AND chu_dc = '0'"))
             Assert.Equal("1", Value("SELECT ch_etc1 FROM chatmessage WHERE ch_content = 'COM-D님이 초대되었습니다.'"))
             Dim col As Integer
