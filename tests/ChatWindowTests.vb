@@ -293,13 +293,15 @@ Public Class ChatWindowTests
             Sub()
                 Dim dlg = Application.OpenForms.OfType(Of frmChatInvitation).FirstOrDefault()
                 If dlg Is Nothing OrElse Not dlg.Visible Then Return
-                timer.Stop()
+                ' The dialog pumps messages while its list loads: wait until COM-D is listed.
+                Dim row = -1
                 With dlg.SprUserlist.Sheets(0)
                     For r = 0 To .RowCount - 1
-                        For c = 0 To .ColumnCount - 1
-                            If .Cells(r, c).Value & "" = "COM-D" Then .Cells(r, 0).Value = True
-                        Next
+                        If .Cells(r, 1).Value & "" = "COM-D" Then row = r
                     Next
+                    If row < 0 Then Return
+                    timer.Stop()
+                    .Cells(row, 0).Value = True
                 End With
                 dlg.선택이동.PerformClick()
                 dlg.BtnOk.PerformClick()
