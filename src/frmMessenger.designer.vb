@@ -393,7 +393,7 @@ Partial Class frmMessenger
         FlatScrollBarRenderer2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.sprUserList1.VerticalScrollBar.Renderer = FlatScrollBarRenderer2
         Me.sprUserList1.VerticalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded
-        Me.sprUserList1.ActiveSheetIndex = 1
+        Me.sprUserList1.ActiveSheetIndex = 0
         Me.sprUserList1.SetActiveViewport(0, -1, -1)
         Me.sprUserList1.SetActiveViewport(1, 1, 0)
         '

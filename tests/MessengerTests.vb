@@ -210,6 +210,14 @@ Public Class MessengerTests
                 Assert.Equal("02   간호부", .Cells(0, .Columns("부서").Index).Value)
             End With
 
+            ' A double-click on a user starts a one-to-one user chat.
+            f.CurrentUserRecord.ID = "admin"
+            ChatListTests.MouseAt(f.sprUserList1, ChatListTests.CellPoint(f.sprUserList1, 0, 2), 2)
+            Dim chat = ChatListTests.ChatWindows().Single()
+            Assert.False(chat.ComChatGubun)
+            Assert.Equal("kim", chat.OtherUserRecord.ID)
+            chat.Close()
+
             ' The department tab: no search box; departments 01, 02, 03, 06, 11 with their active users (jung has stopped).
             f.sTabUser2.SelectedTabIndex = 1
             TestDb.Pump(200)
