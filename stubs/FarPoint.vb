@@ -1190,44 +1190,21 @@ Namespace Global.FarPoint.Win.Spread
     Public Property Visible As Boolean = True
   End Class
 
+  ''' <summary>The columns and rows of the row header and the column footer.</summary>
+  Public Class HeaderArea
+    Public ReadOnly Property Columns As New FarPoint.Win.Spread.Columns
+    Public ReadOnly Property Rows As New FarPoint.Win.Spread.Rows(Nothing, True)
+    Public Property DefaultStyle As FarPoint.Win.Spread.StyleInfo = New StyleInfo
+  End Class
+
   ''' <summary>Shown as a numbered column 40 pixels wide when Visible.</summary>
   Public Class RowHeader
-    Private ReadOnly _columns As New FarPoint.Win.Spread.Columns
-    Private ReadOnly _rows As New FarPoint.Win.Spread.Rows(Nothing, True)
-
-    Public ReadOnly Property Columns As FarPoint.Win.Spread.Columns
-      Get
-        Return _columns
-      End Get
-    End Property
-
-    Public ReadOnly Property Rows As FarPoint.Win.Spread.Rows
-      Get
-        Return _rows
-      End Get
-    End Property
-
-    Public Property DefaultStyle As FarPoint.Win.Spread.StyleInfo = New StyleInfo
+    Inherits HeaderArea
     Public Property Visible As Boolean = True
   End Class
 
   Public Class ColumnFooter
-    Private ReadOnly _columns As New FarPoint.Win.Spread.Columns
-    Private ReadOnly _rows As New FarPoint.Win.Spread.Rows(Nothing, True)
-
-    Public ReadOnly Property Columns As FarPoint.Win.Spread.Columns
-      Get
-        Return _columns
-      End Get
-    End Property
-
-    Public ReadOnly Property Rows As FarPoint.Win.Spread.Rows
-      Get
-        Return _rows
-      End Get
-    End Property
-
-    Public Property DefaultStyle As FarPoint.Win.Spread.StyleInfo = New StyleInfo
+    Inherits HeaderArea
   End Class
 
   Public Class FilterBar
