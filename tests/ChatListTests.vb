@@ -102,7 +102,7 @@ Public Class ChatListTests
         MouseAt(spr, CellPoint(spr, row, col), 1, button)
     End Sub
 
-    Private Shared Function Cell(spr As FpSpread, row As Integer, column As String) As Object
+    Friend Shared Function Cell(spr As FpSpread, row As Integer, column As String) As Object
         With spr.Sheets(0)
             Return .Cells(row, .Columns(column).Index).Value
         End With

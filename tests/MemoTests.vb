@@ -32,12 +32,6 @@ Public Class MemoTests
                     "(5, '1', '02', '다른 부서', '{\rtf1 y}', 'COM-C', '이', '20260106', '20260106100000', '0')", Local, "{\rtf1\ansi{\fonttbl{\f0 Gulim;}}\f0\b \u-20300?\b0  \u-21259?\u-13888?}")
     End Sub
 
-    Private Shared Function Cell(spr As FpSpread, row As Integer, column As String) As Object
-        With spr.Sheets(0)
-            Return .Cells(row, .Columns(column).Index).Value
-        End With
-    End Function
-
     Private Shared Function Board(auto As Integer, column As String) As String
         Return TestDb.Rows("SELECT " & column & " FROM board WHERE bd_auto = " & auto)(0)(0) & ""
     End Function
@@ -85,17 +79,17 @@ Public Class MemoTests
             Dim shared1 = f.SprGongtongMemo
             Assert.Equal(2, shared1.Sheets(0).RowCount)
             ' Newest first; the first line cut to 35 characters, the date from bd_indate, the writer.
-            Assert.Equal(2, CInt(Cell(shared1, 0, "Auto")))
-            Assert.Equal("내 공지", Cell(shared1, 0, "작성내용"))
-            Assert.Equal("가나다라마바사아자차가나다라마바사아자차가나다라마바사아자차가나다라마...", Cell(shared1, 1, "작성내용"))
-            Assert.Equal("2026.01.02.", Cell(shared1, 1, "작성일자"))
-            Assert.Equal("COM-B", Cell(shared1, 1, "ID"))
-            Assert.Equal("김", Cell(shared1, 1, "User"))
-            Assert.Equal("00", Cell(shared1, 1, "Bu"))
+            Assert.Equal(2, CInt(ChatListTests.Cell(shared1, 0, "Auto")))
+            Assert.Equal("내 공지", ChatListTests.Cell(shared1, 0, "작성내용"))
+            Assert.Equal("가나다라마바사아자차가나다라마바사아자차가나다라마바사아자차가나다라마...", ChatListTests.Cell(shared1, 1, "작성내용"))
+            Assert.Equal("2026.01.02.", ChatListTests.Cell(shared1, 1, "작성일자"))
+            Assert.Equal("COM-B", ChatListTests.Cell(shared1, 1, "ID"))
+            Assert.Equal("김", ChatListTests.Cell(shared1, 1, "User"))
+            Assert.Equal("00", ChatListTests.Cell(shared1, 1, "Bu"))
 
             Dim dept = f.SprBuseoMemo
             Assert.Equal(1, dept.Sheets(0).RowCount)
-            Assert.Equal("부서 공지", Cell(dept, 0, "작성내용"))
+            Assert.Equal("부서 공지", ChatListTests.Cell(dept, 0, "작성내용"))
             Assert.Equal("원무과", f.LblBuseoMyung.Text)
         Finally
             ChatListTests.CloseAll()
@@ -125,7 +119,7 @@ Public Class MemoTests
             Assert.Equal(Local, Board(auto, "bd_userid"))
             Assert.Equal("본인", Board(auto, "bd_username"))
             Assert.Equal(Format(Date.Today, "yyyyMMdd"), Board(auto, "bd_ymd"))
-            Assert.Equal("점심 메뉴 공지", Cell(f.SprGongtongMemo, 0, "작성내용"))
+            Assert.Equal("점심 메뉴 공지", ChatListTests.Cell(f.SprGongtongMemo, 0, "작성내용"))
             ' Every other computer whose shared memo alert is on gets the memo's number.
             Assert.Equal({CStr(auto), CStr(auto), CStr(auto), ""}, {Flag("COM-B", "bl_etc1"), Flag("COM-C", "bl_etc1"), Flag("COM-D", "bl_etc1"), Flag(Local, "bl_etc1")})
 
@@ -138,7 +132,7 @@ Public Class MemoTests
             Dim auto2 = CInt(TestDb.Rows("SELECT MAX(bd_auto) FROM board")(0)(0))
             Assert.Equal("1", Board(auto2, "bd_gubun"))
             Assert.Equal("01", Board(auto2, "bd_bu"))
-            Assert.Equal("부서 회의", Cell(f.SprBuseoMemo, 0, "작성내용"))
+            Assert.Equal("부서 회의", ChatListTests.Cell(f.SprBuseoMemo, 0, "작성내용"))
             Assert.Equal({CStr(auto2), "", "", ""}, {Flag("COM-B", "bl_etc2"), Flag("COM-C", "bl_etc2"), Flag("COM-D", "bl_etc2"), Flag(Local, "bl_etc2")})
 
             ' 취소 saves nothing.
@@ -173,7 +167,7 @@ Public Class MemoTests
             TestDb.Pump(200)
             Assert.Empty(MemoWindows())
             Assert.Equal("고친 공지", Board(2, "bd_content"))
-            Assert.Equal("고친 공지", Cell(spr, 0, "작성내용"))
+            Assert.Equal("고친 공지", ChatListTests.Cell(spr, 0, "작성내용"))
 
             ' Row 1 is COM-B's memo 1: the 수정 menu opens it to read only, once.
             MenuOn(f, spr, 1, f.TsmMemoModify)
@@ -210,7 +204,7 @@ Public Class MemoTests
             Assert.Equal("1", Board(2, "bd_dc"))
             Assert.Equal(Local, Board(2, "bd_dcuser"))
             Assert.Equal(1, spr.Sheets(0).RowCount)
-            Assert.Equal(1, CInt(Cell(spr, 0, "Auto")))
+            Assert.Equal(1, CInt(ChatListTests.Cell(spr, 0, "Auto")))
         Finally
             ChatListTests.CloseAll()
         End Try
