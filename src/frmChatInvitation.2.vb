@@ -36,9 +36,9 @@ Partial Public Class frmChatInvitation
         MsgSql = MsgSql & " ORDER BY user_name ASC"
         MyDono = My_SELECT(myCon, MsgSql, WSREC.DBDir)
 
-        ' On an empty result the sheet is not cleared, so a search with no match leaves the
-        ' previous rows displayed.
+        ' An empty result empties the sheet, so a search with no match lists nobody.
         If MyDono.Rows.Count = 0 Then
+            SprUserlist.Sheets(0).RowCount = 0
             MyDono.Dispose()
             MyDono = Nothing
 
@@ -86,8 +86,9 @@ Partial Public Class frmChatInvitation
         MsgSql = MsgSql & " ORDER BY computer_name ASC "
         MyDono = My_SELECT(myCon, MsgSql, WSREC.DBDir)
 
-        ' As with the staff list, no match leaves the previous rows on screen.
+        ' As with the staff list, no match empties the sheet.
         If MyDono.Rows.Count = 0 Then
+            SprUserlist.Sheets(0).RowCount = 0
             MyDono.Dispose()
             MyDono = Nothing
             Exit Sub

@@ -175,7 +175,8 @@ Public Class frmChatSo
     End Sub
 
     Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
-        Me.Dispose()
+        ' Mono: Dispose inside ShowDialog leaves the owner disabled; Close ends the dialog.
+        Me.Close()
     End Sub
 
     Private Sub SprList_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles SprList.CellDoubleClick

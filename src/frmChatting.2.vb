@@ -135,6 +135,7 @@ Partial Public Class frmChatting
         TimerChat.Interval = 1000
         TimerChat.Start()
         Call FormFocusChange(True, GroupChatting, ComChatGubun)
+        FormFocus = True
         ' Set last, once the room, history and settings are in place.
         FormOpen = True
     End Sub

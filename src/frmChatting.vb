@@ -40,6 +40,8 @@ Partial Public Class frmChatting
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Mono: the TextBox's own ContextMenu wins over CmsSo (the ContextMenuStrip).
+        TxtChat.ContextMenu = Nothing
     End Sub
 
 End Class

@@ -95,8 +95,8 @@ Partial Public Class frmMessenger
                 ' place.
                 If .RowCount > 0 Then
                     'Row, Col, RowCount, ColCount, DataOnly
-                    .ClearRange(0, 0, .RowCount - 1, 1, True)
-                    .ClearRange(0, 2, .RowCount - 1, 3, True)
+                    .ClearRange(0, 0, .RowCount, 1, True)
+                    .ClearRange(0, 2, .RowCount, 3, True)
                 End If
 
                 .RowCount = ts.Rows.Count

@@ -67,6 +67,8 @@ Partial Public Class frmMessenger
         TimerMessenger.Dispose()
         TimerOnline.Dispose()
         Timer1minute.Dispose()
+        ' Mono: a tray icon left to its finalizer fails or holds the process after exit.
+        NotifyIcon.Dispose()
 
         'DB 접속 접속종료
         If myCon IsNot Nothing Then
@@ -700,7 +702,11 @@ Partial Public Class frmMessenger
         '메모 알림
         Dim MemoGubun As Boolean
         Dim MemoAuto As Integer
-        If MemoAlrimChk(LocalComputerRecord.Name, MemoGubun, MemoAuto) Then ShowLoadMemoAlert(MemoGubun, MemoAuto)
+        If MemoAlrimChk(LocalComputerRecord.Name, MemoGubun, MemoAuto) Then
+            ' Another copy's new notice is listed on this board too.
+            MemoLoad(IIf(MemoGubun, SprGongtongMemo, SprBuseoMemo), MemoGubun, IIf(MemoGubun, "0", LblBuseoMyung.Tag))
+            ShowLoadMemoAlert(MemoGubun, MemoAuto)
+        End If
 
     End Sub
 

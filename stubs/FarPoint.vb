@@ -520,7 +520,7 @@ Namespace Global.FarPoint.Win.Spread
         Dim spot = Align(inner, img.Size, If(ha = CellHorizontalAlignment.General, CellHorizontalAlignment.Center, ha), va)
         g.DrawImage(img, spot.X, spot.Y, img.Width, img.Height)
       Else
-        Dim txt = cell.Text
+        Dim txt = RichTextCellType.Shown(ct, cell.Text)
         If txt = "" Then Return
         Dim flags = WrapFlags(ct) Or If(va = CellVerticalAlignment.Bottom, TextFormatFlags.Bottom, TextFormatFlags.VerticalCenter)
         Select Case ha
@@ -738,7 +738,7 @@ Namespace Global.FarPoint.Win.Spread
         If TypeOf cell.Value Is Image Then
           h = DirectCast(cell.Value, Image).Height
         Else
-          Dim text = If(TypeOf ct Is CheckBoxCellType, DirectCast(ct, CheckBoxCellType).Caption, cell.Text)
+          Dim text = If(TypeOf ct Is CheckBoxCellType, DirectCast(ct, CheckBoxCellType).Caption, RichTextCellType.Shown(ct, cell.Text))
           If String.IsNullOrEmpty(text) Then Continue For
           h = TextRenderer.MeasureText(text, If(cell.Font, If(col.Font, baseFont)), New Size(Math.Max(1, width - 4), 0), FpSpread.WrapFlags(ct)).Height
         End If
@@ -1498,13 +1498,21 @@ Namespace Global.FarPoint.Win.Spread.CellType
     Public Property WordWrap As Boolean
   End Class
 
-  ''' <summary>Shows its value as plain text, wrapped like TextCellType.</summary>
+  ''' <summary>Shows the text of an RTF value (any other value as it is), wrapped like TextCellType.</summary>
   Public Class RichTextCellType
     Implements ICellType, ICellRenderer
     Public Property WordWrap As Boolean
     Public Property [ReadOnly] As Boolean
     Public Property MaxLength As Integer
     Public Property Multiline As Boolean
+
+    ''' <summary>The text a cell of the given type shows: the text of an RTF value in a RichTextCellType.</summary>
+    Friend Shared Function Shown(ct As ICellType, text As String) As String
+      If Not TypeOf ct Is RichTextCellType OrElse Not text.StartsWith("{\rtf") Then Return text
+      Using box As New RichTextBox With {.Rtf = text}
+        Return box.Text
+      End Using
+    End Function
   End Class
 
   Public Class GeneralCellType

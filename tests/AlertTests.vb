@@ -121,6 +121,12 @@ Public Class AlertTests
 
             ChatListTests.MouseAt(alert.LblText, New Point(90, 40))
             Assert.Equal(memo, CInt(Application.OpenForms.OfType(Of frmMemoWrite).Single().Tag))
+            ' The board lists it without a restart; a department memo reloads the department board.
+            Assert.Equal("공지", ChatListTests.Cell(f.SprGongtongMemo, 0, "작성내용"))
+            ChatExecute("INSERT INTO board (bd_gubun, bd_bu, bd_content, bd_rtf, bd_userid, bd_username, bd_ymd, bd_indate, bd_dc) VALUES ('1', '01', '부서 공지', '{\rtf1 x}', 'COM-B', '김', '20260101', '20260101130000', '0')")
+            ChatExecute("UPDATE baselist SET bl_etc2 = @p0 WHERE bl_gubun = 'CLICKTALK' AND bl_code = @p1", memo + 1, ChatListTests.Local)
+            Assert.True(ChatListTests.WaitFor(Function() f.SprBuseoMemo.Sheets(0).RowCount = 1))
+            Assert.Equal("부서 공지", ChatListTests.Cell(f.SprBuseoMemo, 0, "작성내용"))
         Finally
             ChatListTests.CloseAll()
         End Try

@@ -228,7 +228,10 @@ Public Class ChatListTests
             Dim loaded = Function(d As frmChatInvitation) d.SprUserlistbuseo.Sheets(0).RowCount > 0
             OnDialog(loaded,
                 Sub(dlg As frmChatInvitation)
-                    ' Search
+                    ' Search: no match lists nobody, then one.
+                    dlg.TxtUserSearch.Text = "zzz"
+                    KeyPress(dlg.TxtUserSearch, "Return")
+                    seen.Add("none:" & dlg.SprUserlist.Sheets(0).RowCount)
                     dlg.TxtUserSearch.Text = "COM-B"
                     KeyPress(dlg.TxtUserSearch, "Return")
                     seen.Add("search:" & dlg.SprUserlist.Sheets(0).RowCount & ":" & dlg.SprUserlist.Sheets(0).Cells(0, 1).Value)
@@ -253,7 +256,7 @@ Public Class ChatListTests
             f.TabControlClass1.SelectedTab = f.TabPage6
             f.BtnComInviteChat.PerformClick()
 
-            Assert.Equal({"search:1:COM-B", "added:1:True", "removed:0:False:True:0", "expanded:True:False", "added:2"}, seen.ToArray())
+            Assert.Equal({"none:0", "search:1:COM-B", "added:1:True", "removed:0:False:True:0", "expanded:True:False", "added:2"}, seen.ToArray())
             Dim room = ChatWindows().Single()
             Assert.Equal(room.ChlAuto & "&True", room.Tag)
             Assert.Equal(3, Members(room.ChlAuto))

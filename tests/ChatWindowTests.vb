@@ -55,9 +55,9 @@ Public Class ChatWindowTests
         frm.BtnSend.PerformClick()
     End Sub
 
-    ''' <summary>Raises a control's own input event (OnKeyPress, OnKeyDown, OnMouseDown ...) as the keyboard or mouse does.</summary>
+    ''' <summary>Raises a control's own input event (OnKeyPress, OnMouseDown, a form's OnDeactivate ...) as the keyboard, mouse or window system does.</summary>
     Private Shared Sub Raise(ctl As Control, onEvent As String, e As EventArgs)
-        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {e})
+        ctl.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {e})
     End Sub
 
     ''' <summary>Presses a mouse button on a grid cell (scrolled into view first).</summary>
@@ -251,10 +251,17 @@ Public Class ChatWindowTests
             Dim row = Find(b, "두번째", col)
             Assert.Equal("", b.SprChat.Sheets(0).Cells(row, b.SprChat.Sheets(0).Columns("내채팅카운트").Index).Value & "")
 
+            ' Another window takes the focus: what comes now waits unread for A.
+            Raise(a, "OnDeactivate", EventArgs.Empty)
+            Send(b, "딴 창 보는 중")
+            TestDb.Pump(1500)
+            Assert.Equal("0", Value("SELECT chr_userread FROM chatread JOIN chatmessage ON ch_auto = chr_chauto WHERE ch_content = '딴 창 보는 중' AND chr_userid = 'COM-A'"))
+            Assert.Equal("1", Value("SELECT chu_unread FROM chatuserinfo WHERE chu_userid = 'COM-A'"))
+
             a.Close()
             Send(b, "창 닫은 뒤")
             Assert.Equal("0", Value("SELECT chr_userread FROM chatread JOIN chatmessage ON ch_auto = chr_chauto WHERE ch_content = '창 닫은 뒤' AND chr_userid = 'COM-A'"))
-            Assert.Equal("1", Value("SELECT chu_unread FROM chatuserinfo WHERE chu_userid = 'COM-A'"))
+            Assert.Equal("2", Value("SELECT chu_unread FROM chatuserinfo WHERE chu_userid = 'COM-A'"))
             a = OpenChat("COM-A", "COM-B")
             Assert.Equal("0", Value("SELECT COUNT(*) FROM chatread WHERE chr_userread = '0'"))
             Assert.Equal("1", Value("SELECT MIN(chr_allread) FROM chatread"))
@@ -443,10 +450,26 @@ Public Class ChatWindowTests
             Assert.StartsWith("COM-B 에게 답장", a.txtReply.Text)
             Send(a, "답장입니다")
             Assert.False(a.txtReply.Visible)
+            ' The reply bubble (RTF) is as tall as its four lines of text, not its RTF source.
+            With a.SprChat.Sheets(0)
+                Dim replyRow = Enumerable.Range(0, .RowCount).Single(Function(r) .Cells(r, .Columns("ReplyAuto").Index).Value & "" <> "")
+                Assert.StartsWith("{\rtf", .Cells(replyRow, .Columns("내채팅").Index).Text)
+                Assert.InRange(.Rows(replyRow).Height, 40, 150)
+            End With
             Assert.Equal(Value("SELECT ch_auto FROM chatmessage WHERE ch_content = '원본 메시지'"), Value("SELECT ch_etc3 FROM chatmessage WHERE ch_content = '답장입니다'"))
 
             a.TxtChat.Text = "복사할 글"
+            ' Mono's own TextBox menu runs a modal loop: Escape ends it should it come up instead of CmsSo.
+            Dim guard As New Timer With {.Interval = 1000, .Enabled = True}
+            AddHandler guard.Tick, Sub()
+                                       guard.Stop()
+                                       If Not a.CmsSo.Visible Then Process.Start("xdotool", "key Escape")
+                                   End Sub
+            ChatListTests.MouseAt(a.TxtChat, New Point(5, 5), 1, MouseButtons.Right)
+            guard.Dispose()
+            Assert.True(a.CmsSo.Visible)
             a.TsmCopy.PerformClick()
+            a.CmsSo.Close()
             a.TxtChat.Text = "앞: "
             a.TsmPaste.PerformClick()
             Assert.Equal("앞: 복사할 글", a.TxtChat.Text)

@@ -100,6 +100,11 @@ Public Class MessengerTests
             TypeEnter(f.TxtComSearch, "COM-C")
             Assert.Equal(1, f.SprComList.Sheets(0).RowCount)
             Assert.Equal("COM-C", Cell(f.SprComList, 0, 2))
+            ' The next search's only row, a computer with no department, shows none (not COM-C's).
+            ChatExecute("INSERT INTO computer (computer_name, computer_uname, computer_bigo) VALUES ('SPARE', '', '')")
+            TypeEnter(f.TxtComSearch, "SPARE")
+            Assert.Equal("SPARE", Cell(f.SprComList, 0, 2))
+            Assert.Null(Cell(f.SprComList, 0, 4))
 
             ' The department tab has no search box.
             f.TabControl1.SelectedTabIndex = 1
@@ -366,12 +371,17 @@ Public Class MessengerTests
     Public Sub ExitLogsOffClearsTheFocusAndClosesTheConnection()
         ChatExecute("INSERT INTO chatuserinfo (chu_userid, chu_chlauto, chu_gubun, chu_focus) VALUES (@p0, 1, '1', '1'), ('COM-B', 1, '1', '1')", Local)
         Dim f = ChatListTests.OpenMessenger()
+        ' The tray icon goes with the window: under Mono one left to its finalizer fails or holds the process.
+        Dim iconDisposed = False, iconDisposedAtClose = False
+        AddHandler f.NotifyIcon.Disposed, Sub() iconDisposed = True
+        AddHandler f.FormClosed, Sub() iconDisposedAtClose = iconDisposed
         Try
             Assert.Equal({"클릭톡을 종료하시겠습니까?"}, TestDb.AnswerMessages(Sub() f.BtnExit.PerformClick(), DialogResult.Cancel).ToArray())
             Assert.False(f.IsDisposed)
 
             TestDb.AnswerMessages(Sub() f.BtnExit.PerformClick(), DialogResult.OK)
             Assert.True(f.IsDisposed)
+            Assert.True(iconDisposedAtClose)
             Assert.Null(myCon)
             Assert.True(DbConLoad2(True))
             Assert.Equal("0", TestDb.Rows("SELECT computer_etc3 FROM computer WHERE computer_name = '" & Local & "'")(0)(0))

@@ -38,6 +38,8 @@ Public Class PhraseBookTests
         timer.Start()
         Try
             menu.PerformClick()
+            ' The chat takes input again once the book is closed.
+            Assert.True(_chat.Enabled)
         Finally
             timer.Stop()
             TestDb.Pump(100)
@@ -151,7 +153,7 @@ Public Class PhraseBookTests
                 so.BtnCancel.PerformClick()
                 Assert.Equal("", so.TxtCode.Text & so.TxtName.Text & so.TxtSo.Text)
                 so.BtnExit.PerformClick()
-                Assert.True(so.IsDisposed)
+                Assert.False(so.Visible)
             End Sub)
         Assert.Equal("COM-B/B1/대기/잠시만 기다려 주세요.", Phrases())
     End Sub
