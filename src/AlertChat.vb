@@ -42,12 +42,13 @@ Public Class AlertChat
             liSql = " SELECT * FROM chatuserinfo WHERE chu_userid = '" & SqlText(MessengerForm.LocalComputerRecord.Name) & "' AND chu_chlauto = '" & liChlAuto & "'"
             liSql = liSql & " AND chu_groupgubun = '" & (If(lbGroupChatting = True, "1", "0")) & "' AND chu_gubun = '" & (If(lbComChatGubun = True, "1", "0")) & "' AND chu_dc = '0' "
             liPop = My_SELECT(myCon, liSql, WSREC.DBDir)
-            ' With no active chatuserinfo row for this user and channel, the balloon is only
-            ' hidden and no window opens. This path exits before Me.Dispose.
+            ' With no active chatuserinfo row for this user and channel, the balloon is hidden
+            ' and released, and no window opens.
             If liPop.Rows.Count = 0 Then
                 HideBalloon()
                 liPop.Dispose()
                 liPop = Nothing
+                Me.Dispose()
                 Exit Sub
             End If
 

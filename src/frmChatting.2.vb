@@ -319,8 +319,8 @@ Partial Public Class frmChatting
                         rcolor = Color.FromArgb(252, 230, 212)
                     End If
 
-                    ' A non-empty ch_etc1 is drawn by GuideChatMessage in two rows. The jump skips
-                    ' the date separator and the reset of the reply values at the end of the loop.
+                    ' A non-empty ch_etc1 is drawn by GuideChatMessage in two rows. The jump goes on
+                    ' to the date separator and the reset of the reply values at the end of the loop.
                     If Not ch_etc1 = "" Then
                         ' Guide messages take two rows, with the text drawn on row 1.
                         .AddRows(0, 2)
@@ -466,6 +466,7 @@ Partial Public Class frmChatting
 
                         End If
                     End If
+Chk:
                     ' When the older message above falls on another day, a heading is inserted. It
                     ' is added after the bubble so it sits above it, between the two days.
                     If Not iYmd2 = "" And Not iYmd = iYmd2 Then
@@ -475,7 +476,6 @@ Partial Public Class frmChatting
                     ' Cleared so the next message does not carry this reply id.
                     iReplyAuto = 0
                     iReplyCheck = False
-Chk:
                 Next
 
                 ' Fewer than 25 rows means no older page came back, so a date heading is placed

@@ -32,9 +32,6 @@ Partial Public Class frmChatting
         Dim lChtMessage As String = ""
         Dim lSpr As SheetView
         lSpr = SprChat.Sheets(0)
-        ' Layout stays suspended while many cells change. It is resumed only inside the branch
-        ' where rows were fetched.
-        SprChat.SuspendLayout()
         lRecChk = lSpr.GetLastNonEmptyRow(1)
         ' GetLastNonEmptyRow returns -1 when column 1 has no content, meaning nothing is shown
         ' yet.
@@ -75,6 +72,8 @@ Partial Public Class frmChatting
             lSQL = lSQL & vbLf & " ORDER BY ch_auto ASC "
             lDb = My_SELECT(myCon, lSQL, WSREC.DBDir)
             If lDb.Rows.Count <> 0 Then
+                ' Layout stays suspended while the fetched rows are written.
+                SprChat.SuspendLayout()
                 Dim MainMessage As String
                 Dim lAtNm As String
                 Dim MainAuto As Integer
@@ -137,8 +136,9 @@ Partial Public Class frmChatting
                         pCodeB = Color.FromArgb(252, 230, 212)
                     End If
                     ' A message's base row moves down by one once any date separator has been
-                    ' written, and by WhiteConclu for an extra name row. Example: lStartRow 10,
-                    ' wcrow 2, ContNum nonzero and WhiteConclu 1 give lRow 14 and lRowChk 15.
+                    ' written, and by WhiteConclu for each extra name row of another sender.
+                    ' Example: lStartRow 10, wcrow 2, ContNum nonzero and WhiteConclu 1 give lRow
+                    ' 14 and lRowChk 15.
                     lRow = lStartRow + wcrow + (If(ContNum <> 0, 1, 0)) + WhiteConclu
                     ' lRowChk is the row for a name or date. It is lRow + 1, except at row 0,
                     ' where it stays 0 so the first block starts at the top.
@@ -275,10 +275,9 @@ Partial Public Class frmChatting
                                     If Not GuideChatmessageCheck(wcrecord("ch_etc1"), lRow - 1, lSpr.Columns("상대채팅").Index, MainMessage, MainAuto, 0) Then
                                         If wcrow > 0 Then
                                             lRow = lRow + 1
-                                            ' WhiteConclu is only ever 0 or 1, so this adds one
-                                            ' row when the first message of the batch opened a new
-                                            ' name block.
-                                            If WhiteConclu = 1 Then
+                                            ' This adds one row once a message of the batch opened
+                                            ' a new name block.
+                                            If WhiteConclu > 0 Then
                                                 lRow = lRow + 1
                                             End If
                                         End If
@@ -327,6 +326,7 @@ Partial Public Class frmChatting
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
                                         lSpr.Rows(lRowChk + 1).Tag = lChtMessage
+                                        WhiteConclu = WhiteConclu + 1
                                     End If
                                 End If
                             Else
@@ -350,6 +350,7 @@ Partial Public Class frmChatting
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
                                     lSpr.Rows(lRowChk + 1).Tag = lChtMessage
+                                    WhiteConclu = WhiteConclu + 1
                                 End If
                             End If
                         Else
@@ -414,9 +415,7 @@ Partial Public Class frmChatting
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
                                     lSpr.Rows(lRowChk + 1).Tag = lChtMessage
-                                    ' This branch runs only for the first row of a batch, so
-                                    ' WhiteConclu is never more than 1. It records that this
-                                    ' message took a name row plus a bubble row.
+                                    ' This message took a name row plus a bubble row.
                                     WhiteConclu = WhiteConclu + 1
                                 End If
                             End If
@@ -431,6 +430,8 @@ Partial Public Class frmChatting
                 ' Pending window messages are processed here, so other handlers can run before
                 ' this method returns.
                 Application.DoEvents()
+            Else
+                lChtFont.Dispose()
             End If
             lSpr = Nothing
             lDb.Dispose()

@@ -207,7 +207,7 @@ Partial Public Class frmChatting
     End Sub
 
     Private Sub 창닫기ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 창닫기ToolStripMenuItem.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmChatting_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -426,14 +426,14 @@ Partial Public Class frmChatting
                 .SelectionFont = New Font("굴림", FontSizeValue - 1)
 
                 .SelectionStart = ReplyTitle.Length
-                .SelectionLength = ReplyCont.Length + ColonCount.Length + 2
+                .SelectionLength = Strings.Left(ReplyCont, 20).Length + RContDot.Length + ColonCount.Length + 2
                 .SelectionColor = Color.Gray
                 .SelectionFont = New Font("굴림", FontSizeValue)
 
                 ' The +3 counts the three line breaks between title, preview, divider and reply.
-                ' For an 8-character title, a 10-character original and size 9 (18-character
+                ' For an 8-character title, a 10-character preview and size 9 (18-character
                 ' divider), the reply text starts at 8 + 10 + 0 + 18 + 3 = 39.
-                .SelectionStart = ReplyTitle.Length + ReplyCont.Length + RContDot.Length + ColonCount.Length + 3
+                .SelectionStart = ReplyTitle.Length + Strings.Left(ReplyCont, 20).Length + RContDot.Length + ColonCount.Length + 3
                 .SelectionLength = Content.Length
                 .SelectionColor = Color.Black
                 .SelectionFont = New Font("굴림", FontSizeValue)
@@ -444,6 +444,7 @@ Partial Public Class frmChatting
                 ' title size and the gray and black colouring.
                 ReplyContent = .Rtf
             End With
+            txtbox.Dispose()
 
         Else
             ' When the original message is not found, the reply goes out as the plain text with no
@@ -489,8 +490,8 @@ Partial Public Class frmChatting
                     Dim ReplyChatRowAuto As Integer = CInt(Val(sheet.Cells(e.Row, sheet.Columns("ReplyAuto").Index).Value))
 
                     ' Each pass that misses loads one more page of older messages and searches
-                    ' again. The loop ends only when the original row is on the sheet or
-                    ' ReplyChatRowAuto is not positive.
+                    ' again. The loop ends when the original row is on the sheet, ReplyChatRowAuto
+                    ' is not positive or no older page is left (the original is gone).
                     Do
                         '원본 채팅 찾기
                         For ii As Integer = 0 To sheet.RowCount - 1
@@ -508,7 +509,7 @@ Partial Public Class frmChatting
                             End If
                         Next
 
-                        If ReplyCheck = False And ReplyChatRowAuto > 0 Then
+                        If ReplyCheck = False And ReplyChatRowAuto > 0 And PrechatAllread = False Then
                             ScrollTopCount += 1
                             PreChatRead(_localUserId, ChlAuto, GroupChatting, ComChatGubun, ScrollTopCount)
                         Else
@@ -742,19 +743,21 @@ Partial Public Class frmChatting
         ' Stays in step with the 14 days shown in the chat message that announces the file.
         ed = Format(Date.Today.AddDays(14), "yyyyMMdd")
 
-        ' Any failure while reading or compressing is swallowed, and the file data becomes
-        ' Nothing.
+        ' A failure while reading or compressing is reported, and the file data becomes Nothing.
         Dim FileLoad = Function(Path As String) As Byte()
                            Try
                                If File.Exists(Path) Then
                                    Return CompressByte(Path)
                                End If
                            Catch ex As Exception
+                               Msg("파일을 읽을 수 없어 전송하지 못했습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
                            End Try
                            Return Nothing
                        End Function
 
         byImg = FileLoad(FilePath)
+        ' Without data no file row is stored, and the message already posted reads as deleted.
+        If byImg Is Nothing Then DeleteFileMsg(FileChatRow) : Exit Sub
 
         strExt = Path.GetExtension(FilePath)
         STR = String.Format(" INSERT INTO chatfile (chf_chauto, chf_gubun, chf_symd, chf_eymd, chf_user, chf_filedata, chf_filename, chf_extension, chf_filesize )

@@ -38,8 +38,8 @@ Partial Public Class frmChatting
                 mDt.Dispose() : Exit Sub
             End If
 
-            ' For an extension value X, the joined filter reads "*X||All Files(*.*)|*.*".
-            If tExtension <> "" Then mFilter.Add($"*{tExtension}|")
+            ' For an extension value X, the joined filter reads "*X|*X|All Files(*.*)|*.*".
+            If tExtension <> "" Then mFilter.Add($"*{tExtension}|*{tExtension}")
 
             mFilter.Add("All Files(*.*)|*.*")
 
@@ -57,8 +57,8 @@ Partial Public Class frmChatting
                                                        Msg("파일이 존재하지 않습니다.", MessageBoxButtons.OK, 1, "")
                                                        Return False
                                                    End If
-                                               Catch
-
+                                               Catch ex As Exception
+                                                   Msg("파일을 저장하지 못했습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
                                                    Return False
                                                End Try
                                            Else

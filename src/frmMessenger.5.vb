@@ -356,10 +356,10 @@ Partial Public Class frmMessenger
         ' that flag for this computer.
         QueryStr += " AND C.computer_etc3 = '1' "
 
-        ' B.bl_myung holds a yyyyMMddHHmmss stamp read as a number, and adding 100 adds one
-        ' minute. A heartbeat stamped ...120530 counts as online until ...120630, so a computer
-        ' counts as online only if it wrote a heartbeat within the last minute.
-        QueryStr += " AND IF((B.bl_myung + 100) > DATE_FORMAT(now(),'%Y%m%d%H%i%s'), 'Y', 'N') = 'Y'; "
+        ' B.bl_myung holds a yyyyMMddHHmmss stamp read as a number. A heartbeat stamped ...120530
+        ' counts as online until ...120630, so a computer counts as online only if it wrote a
+        ' heartbeat within the last minute.
+        QueryStr += " AND IF(B.bl_myung > DATE_FORMAT(now() - INTERVAL 1 MINUTE,'%Y%m%d%H%i%s'), 'Y', 'N') = 'Y'; "
 
         Dim ts As DataTable
         ts = My_SELECT(myCon, QueryStr, WSREC.DBDir)
@@ -369,6 +369,7 @@ Partial Public Class frmMessenger
             ' Column 0 is cleared first, so computers that went offline since the last check lose
             ' their icon.
             For i As Integer = 0 To .RowCount - 1
+                If TypeOf .Cells(i, 0).Value Is Bitmap Then .Cells(i, 0).Value.Dispose()
                 .Cells(i, 0).Value = Nothing
             Next
             If ts.Rows.Count > 0 Then
@@ -388,6 +389,7 @@ Partial Public Class frmMessenger
         With SprComBuseo.Sheets(0)
             SprComBuseo.SuspendLayout()
             For i As Integer = 0 To .RowCount - 1
+                If TypeOf .Cells(i, 0).Value Is Bitmap Then .Cells(i, 0).Value.Dispose()
                 .Cells(i, 0).Value = Nothing
             Next
             If ts.Rows.Count > 0 Then
@@ -447,7 +449,7 @@ Partial Public Class frmMessenger
         ComR.Sebu2 = Trim(Mid(Trim(ts.Rows(0)("computer_bigo") & ""), 5, 2))
         ComR.Sebu3 = Trim(Mid(Trim(ts.Rows(0)("computer_bigo") & ""), 7, 2))
 
-        Dim ComLogin As String = ts.Rows(0)("computer_etc3")
+        Dim ComLogin As String = ts.Rows(0)("computer_etc3") & ""
 
         ' An empty or "0" flag is set to '1', which makes this computer eligible to show as online
         ' to others.

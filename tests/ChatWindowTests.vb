@@ -289,6 +289,29 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MessagesOfSeveralMembersInOnePollEachKeepTheirBubble()
+        Dim a = OpenGroup("COM-A", "COM-B", "COM-C")
+        Dim b = OpenRoom("COM-B", a.ChlAuto)
+        Dim c = OpenRoom("COM-C", a.ChlAuto)
+        Try
+            a.TimerChat.Stop()
+            Send(b, "B 첫째")
+            Send(c, "C 둘째")
+            Send(b, "B 셋째")
+            a.TimerChat.Start()
+            TestDb.Pump(1500)
+            Dim col As Integer
+            Dim rows = {"B 첫째", "C 둘째", "B 셋째"}.Select(Function(t) Find(a, t, col)).ToArray()
+            Assert.DoesNotContain(-1, rows)
+            Assert.True(rows(0) < rows(1) AndAlso rows(1) < rows(2))
+        Finally
+            a.Close()
+            b.Close()
+            c.Close()
+        End Try
+    End Sub
+
     ' ---- 4. group room ----
 
     <Fact>
@@ -473,6 +496,20 @@ Public Class ChatWindowTests
             a.TxtChat.Text = "앞: "
             a.TsmPaste.PerformClick()
             Assert.Equal("앞: 복사할 글", a.TxtChat.Text)
+
+            ' A reply whose original is gone: the click stops once no older page is left.
+            a.Close()
+            My_EXECUTE(myCon, "UPDATE chatmessage SET ch_dc = '1' WHERE ch_content = '원본 메시지'", WSREC.DBDir)
+            a = OpenChat("COM-A", "COM-B")
+            With a.SprChat.Sheets(0)
+                Dim replyRow = Enumerable.Range(0, .RowCount).Single(Function(r) .Cells(r, .Columns("ReplyAuto").Index).Value & "" <> "")
+                Dim hung As New Threading.Timer(Sub(state)
+                                                    Console.Error.WriteLine("the click on a reply never returned")
+                                                    Environment.Exit(3)
+                                                End Sub, Nothing, 20000, Threading.Timeout.Infinite)
+                ClickCell(a, replyRow, .Columns("내채팅").Index, MouseButtons.Left)
+                hung.Dispose()
+            End With
         Finally
             a.Close()
         End Try
@@ -517,6 +554,13 @@ Public Class ChatWindowTests
             texts = TestDb.AnswerMessages(Sub() b.tsmFileDownload.PerformClick())
             b.CmsChatCopy.Close()
             Assert.Equal({"해당 파일이 만료되었거나 삭제되었습니다."}, texts)
+
+            ' A file that can't be read is reported and stores no file row.
+            Using lock As New FileStream(source, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                AnswerFileDialog(Sub() texts = TestDb.AnswerMessages(Sub() a.파일전송ToolStripMenuItem.PerformClick()), source)
+            End Using
+            Assert.StartsWith("파일을 읽을 수 없어 전송하지 못했습니다.", Assert.Single(texts))
+            Assert.Equal("1", Value("SELECT COUNT(*) FROM chatfile"))
         Finally
             a.Close()
             If b IsNot Nothing Then b.Close()
