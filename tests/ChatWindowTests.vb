@@ -88,6 +88,13 @@ Public Class ChatWindowTests
         Return -1
     End Function
 
+    ''' <summary>The one row of the chat grid that holds a reply (a ReplyAuto value).</summary>
+    Private Shared Function ReplyRow(frm As frmChatting) As Integer
+        With frm.SprChat.Sheets(0)
+            Return Enumerable.Range(0, .RowCount).Single(Function(r) .Cells(r, .Columns("ReplyAuto").Index).Value & "" <> "")
+        End With
+    End Function
+
     ''' <summary>Every shown text of the chat grid, row by row (cells of a row joined by "|").</summary>
     Private Shared Function GridRows(frm As frmChatting) As List(Of String)
         Dim list As New List(Of String)
@@ -475,9 +482,9 @@ Public Class ChatWindowTests
             Assert.False(a.txtReply.Visible)
             ' The reply bubble (RTF) is as tall as its four lines of text, not its RTF source.
             With a.SprChat.Sheets(0)
-                Dim replyRow = Enumerable.Range(0, .RowCount).Single(Function(r) .Cells(r, .Columns("ReplyAuto").Index).Value & "" <> "")
-                Assert.StartsWith("{\rtf", .Cells(replyRow, .Columns("내채팅").Index).Text)
-                Assert.InRange(.Rows(replyRow).Height, 40, 150)
+                Dim reply = ReplyRow(a)
+                Assert.StartsWith("{\rtf", .Cells(reply, .Columns("내채팅").Index).Text)
+                Assert.InRange(.Rows(reply).Height, 40, 150)
             End With
             Assert.Equal(Value("SELECT ch_auto FROM chatmessage WHERE ch_content = '원본 메시지'"), Value("SELECT ch_etc3 FROM chatmessage WHERE ch_content = '답장입니다'"))
 
@@ -502,12 +509,12 @@ Public Class ChatWindowTests
             My_EXECUTE(myCon, "UPDATE chatmessage SET ch_dc = '1' WHERE ch_content = '원본 메시지'", WSREC.DBDir)
             a = OpenChat("COM-A", "COM-B")
             With a.SprChat.Sheets(0)
-                Dim replyRow = Enumerable.Range(0, .RowCount).Single(Function(r) .Cells(r, .Columns("ReplyAuto").Index).Value & "" <> "")
+                Dim reply = ReplyRow(a)
                 Dim hung As New Threading.Timer(Sub(state)
                                                     Console.Error.WriteLine("the click on a reply never returned")
                                                     Environment.Exit(3)
                                                 End Sub, Nothing, 20000, Threading.Timeout.Infinite)
-                ClickCell(a, replyRow, .Columns("내채팅").Index, MouseButtons.Left)
+                ClickCell(a, reply, .Columns("내채팅").Index, MouseButtons.Left)
                 hung.Dispose()
             End With
         Finally
