@@ -729,11 +729,11 @@ Partial Class frmMessenger
         Me.TabItem1.BorderColor = System.Drawing.Color.White
         Me.TabItem1.Name = "TabItem1"
         Me.TabItem1.Text = "아이디별"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeUserAndChatTabs()
+        InitializeChatAndComputerTabs()
+        InitializeComputerBuseoList()
+        InitializeComputerChatAndMemoTabs()
+        InitializeMemoLockAndMenus()
     End Sub
 
 End Class

@@ -1,5 +1,5 @@
 ' Stand-in for System.Windows.Clipboard (WPF, PresentationCore), which Mono does not have.
-' frmChatting.6.vb and frmChatting.7.vb call its SetText and GetText; both hand on to
+' frmChatting.MenusAndReply.vb and frmChatting.Files.vb call its SetText and GetText; both hand on to
 ' System.Windows.Forms.Clipboard, so the calling lines stay as they are.
 Namespace Global.System.Windows
 

@@ -5,7 +5,7 @@ Partial Class frmMessenger
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeMemoLockAndMenus()
         Dim checkBoxCellType5 As FarPoint.Win.Spread.CellType.CheckBoxCellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMessenger))
         Me.SprGongtongMemo_Sheet1.RowHeader.DefaultStyle.BackColor = System.Drawing.Color.Empty

@@ -9,7 +9,7 @@ Partial Public Class frmMessenger
     Inherits DevComponents.DotNetBar.OfficeForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeUserAndChatTabs()
         Me.TabControlPanel2.Controls.Add(Me.sprUserList2)
         '
         'TabControlPanel2
