@@ -143,7 +143,7 @@ Partial Public Class frmChatting
         End If
     End Sub
 
-    Private Sub frmChatScreen_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frmChatting_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         If (FormFocus = False) Then
             If FormOpen = True And ActivateEventDelay = True Then
                 If myCon Is Nothing = False Then
@@ -153,7 +153,7 @@ Partial Public Class frmChatting
             End If
         End If
     End Sub
-    Private Sub frmChatScreen_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
+    Private Sub frmChatting_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
         If (FormFocus = True) Then
             If FormOpen = True And ActivateEventDelay = True Then
                 FormFocusChange(False, GroupChatting, ComChatGubun)
