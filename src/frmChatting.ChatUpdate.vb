@@ -13,11 +13,11 @@ Partial Public Class frmChatting
     ''' date separators. Only messages matching both flags with ch_dc '0' are shown.
     ''' </summary>
     Private Sub ChatUpdate(ByVal Chlauto As Integer, ByVal GroupChatting As Boolean, ByVal lUsrRID As String, ByVal ComChatGubun As Boolean, Optional ByVal FileSend As Boolean = False)
-        Dim pCode As Color = Color.FromArgb(210, 234, 240)
-        Dim pCodeB As Color = Color.FromArgb(252, 230, 212)
+        Dim MyBackColor As Color = Color.FromArgb(210, 234, 240)
+        Dim OtherBackColor As Color = Color.FromArgb(252, 230, 212)
         Dim pCodeC As Color = Color.LightGray
-        Dim lRec As Integer
-        Dim lRecChk As Integer
+        Dim lStartAuto As Integer
+        Dim lLastRow As Integer
         Dim lRow As Integer
         Dim lRowChk As Integer
         Dim lSQL As String
@@ -26,34 +26,33 @@ Partial Public Class frmChatting
         ' ch_gubun.
         Dim lGB As String = If(GroupChatting, "1", "0")
         Dim lChatGB As String = If(ComChatGubun, "1", "0")
-        Dim lFontSize As Integer = My.Settings.ChatFontsize
-        Dim lChtFont As Font = New Font("굴림", lFontSize)
+        Dim lChtFont As Font = New Font("굴림", My.Settings.ChatFontsize)
         Dim lChtColor As Color = Color.FromArgb(251, 146, 98)
-        Dim lChtMessage As String = ""
+        Dim lFileAuto As String = ""
         Dim lSpr As SheetView
         lSpr = SprChat.Sheets(0)
-        lRecChk = lSpr.GetLastNonEmptyRow(1)
-        ' GetLastNonEmptyRow returns -1 when column 1 has no content, meaning nothing is shown
+        lLastRow = lSpr.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
+        ' GetLastNonEmptyRow returns -1 when the sheet has no data, meaning nothing is shown
         ' yet.
-        If lRecChk = -1 Then
+        If lLastRow = -1 Then
             ' On an empty grid the starting id is the table's AUTO_INCREMENT value, read once, so
             ' every message that arrives after the window first looked is fetched.
             If EmptyStartAuto = 0 Then
-                Dim lTSQL1 As String = " SELECT AUTO_INCREMENT AS lastauto FROM INFORMATION_SCHEMA.TABLES "
-                lTSQL1 = lTSQL1 & " WHERE TABLE_NAME = 'chatmessage' AND TABLE_SCHEMA = 'cs2002' "
-                Dim lDbTmp1 As DataTable
-                lDbTmp1 = My_SELECT(myCon, lTSQL1, WSREC.DBDir)
-                EmptyStartAuto = lDbTmp1.Rows(0)("lastauto")
-                lDbTmp1.Dispose()
+                Dim lAutoSQL As String = " SELECT AUTO_INCREMENT AS lastauto FROM INFORMATION_SCHEMA.TABLES "
+                lAutoSQL = lAutoSQL & " WHERE TABLE_NAME = 'chatmessage' AND TABLE_SCHEMA = 'cs2002' "
+                Dim lAutoDb As DataTable
+                lAutoDb = My_SELECT(myCon, lAutoSQL, WSREC.DBDir)
+                EmptyStartAuto = lAutoDb.Rows(0)("lastauto")
+                lAutoDb.Dispose()
             End If
-            lRec = EmptyStartAuto
+            lStartAuto = EmptyStartAuto
         Else
-            ' The Auto cell on the last row used in column 1 is where incremental loading resumes.
+            ' The Auto cell on the last row with data is where incremental loading resumes.
             ' Every written bubble stores its ch_auto there. If that cell is empty, the value
             ' converts to 0 and nothing is fetched.
-            lRec = lSpr.Cells(lRecChk, lSpr.Columns("Auto").Index).Value
+            lStartAuto = lSpr.Cells(lLastRow, lSpr.Columns("Auto").Index).Value
         End If
-        If lRec <> 0 Then
+        If lStartAuto <> 0 Then
             ' The query returns one row per message. readcount counts the joined chatread rows
             ' marked read, and chongcount counts all joined chatread rows.
             lSQL = " SELECT *, SUM(CASE WHEN chr_userread = '1' THEN 1 ELSE 0 END) readcount, COUNT(1) chongcount FROM chatmessage "
@@ -61,9 +60,9 @@ Partial Public Class frmChatting
             lSQL = lSQL & vbLf & " ON ch_auto = chr_chauto "
             lSQL = lSQL & vbLf & " WHERE ch_chlauto = " & Chlauto
             lSQL = lSQL & vbLf & " AND chr_leave <> '1' "
-            ' On an empty grid the messages from lRec on are fetched. Otherwise every message with
+            ' On an empty grid the messages from lStartAuto on are fetched. Otherwise every message with
             ' a larger id than the last one shown is fetched.
-            lSQL = lSQL & vbLf & If(lRecChk = -1, " AND ch_auto >= ", " AND ch_auto > ") & lRec
+            lSQL = lSQL & vbLf & If(lLastRow = -1, " AND ch_auto >= ", " AND ch_auto > ") & lStartAuto
             lSQL = lSQL & vbLf & " AND ch_groupgubun = '" & lGB & "' "
             lSQL = lSQL & vbLf & " AND chr_groupgubun = '" & lGB & "' "
             lSQL = lSQL & vbLf & " AND ch_gubun = '" & lChatGB & "' "
@@ -75,15 +74,15 @@ Partial Public Class frmChatting
                 ' Layout stays suspended while the fetched rows are written.
                 SprChat.SuspendLayout()
                 Dim MainMessage As String
-                Dim lAtNm As String
+                Dim lTimeText As String
                 Dim MainAuto As Integer
                 Dim MainAtCnt As String
-                Dim ContNum As Integer = 0
+                Dim YmdInputCnt As Integer = 0
                 ' This is the first free row below existing content, 0 on an empty grid.
-                Dim lStartRow As Integer = lSpr.GetLastNonEmptyRow(1) + 1
-                Dim WhiteConclu As Integer = 0
+                Dim lStartRow As Integer = lSpr.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
+                Dim NameRowCount As Integer = 0
                 Dim lReply As Integer = 0
-                Dim lrpCtn As Boolean = False
+                Dim lIsReply As Boolean = False
                 ' One cell-type instance is shared by every reply cell written in this call.
                 Dim ReadOnlyCell As RichTextCellType = New RichTextCellType
                 ReadOnlyCell.Multiline = True
@@ -97,7 +96,7 @@ Partial Public Class frmChatting
                 For wcrow As Integer = 0 To lDb.Rows.Count - 1
                     Dim wcrecord As DataRow = lDb.Rows(wcrow)
                     MainMessage = wcrecord("ch_content")
-                    lAtNm = ChatDateFormat(Strings.Left(wcrecord("ch_updatedate"), 12))
+                    lTimeText = ChatDateFormat(Strings.Left(wcrecord("ch_updatedate"), 12))
                     MainAuto = wcrecord("ch_auto")
                     ' The unread count is recipients minus readers, with members who left already
                     ' excluded by the query. Example: chongcount 5 and readcount 3 give "2".
@@ -105,8 +104,8 @@ Partial Public Class frmChatting
                     ' MainAtCnt is a String, and comparing it with 0 converts it to a number. A
                     ' count of zero is shown as blank.
                     MainAtCnt = If((MainAtCnt = 0), "", MainAtCnt)
-                    lChtMessage = Trim(wcrecord("ch_etc2") & "")
-                    lrpCtn = (Trim(wcrecord("ch_etc3") & "") <> "")
+                    lFileAuto = Trim(wcrecord("ch_etc2") & "")
+                    lIsReply = (Trim(wcrecord("ch_etc3") & "") <> "")
 
                     If Trim(wcrecord("ch_etc3") & "") <> "" Then
                         lReply = Val(wcrecord("ch_etc3"))
@@ -115,31 +114,31 @@ Partial Public Class frmChatting
                     End If
 
                     If lReply > 0 Then
-                        lrpCtn = True
+                        lIsReply = True
                     End If
 
-                    ' A non-empty but non-numeric ch_etc3 still sets lrpCtn, so ReplyContent is
+                    ' A non-empty but non-numeric ch_etc3 still sets lIsReply, so ReplyContent is
                     ' called with 0. Only lReply > 0 switches the cell to the read-only rich-text
                     ' type and stores ReplyAuto.
-                    If lrpCtn Then
+                    If lIsReply Then
                         MainMessage = ReplyContent(lReply, MainMessage)
                     End If
 
                     ' A non-empty ch_etc2 gives both sides the same colour and is kept in the row
                     ' Tag. Both colours are reset for each message, so a highlight never carries
                     ' over to the next one.
-                    If lChtMessage <> "" Then
-                        pCode = Color.FromArgb(251, 146, 98)
-                        pCodeB = Color.FromArgb(251, 146, 98)
+                    If lFileAuto <> "" Then
+                        MyBackColor = Color.FromArgb(251, 146, 98)
+                        OtherBackColor = Color.FromArgb(251, 146, 98)
                     Else
-                        pCode = Color.FromArgb(210, 234, 240)
-                        pCodeB = Color.FromArgb(252, 230, 212)
+                        MyBackColor = Color.FromArgb(210, 234, 240)
+                        OtherBackColor = Color.FromArgb(252, 230, 212)
                     End If
                     ' A message's base row moves down by one once any date separator has been
-                    ' written, and by WhiteConclu for each extra name row of another sender.
-                    ' Example: lStartRow 10, wcrow 2, ContNum nonzero and WhiteConclu 1 give lRow
+                    ' written, and by NameRowCount for each extra name row of another sender.
+                    ' Example: lStartRow 10, wcrow 2, YmdInputCnt nonzero and NameRowCount 1 give lRow
                     ' 14 and lRowChk 15.
-                    lRow = lStartRow + wcrow + (If(ContNum <> 0, 1, 0)) + WhiteConclu
+                    lRow = lStartRow + wcrow + (If(YmdInputCnt <> 0, 1, 0)) + NameRowCount
                     ' lRowChk is the row for a name or date. It is lRow + 1, except at row 0,
                     ' where it stays 0 so the first block starts at the top.
                     If lRow <> 0 Then
@@ -151,7 +150,7 @@ Partial Public Class frmChatting
                     ' first 8 characters differ. The first row of a batch is handled by its own
                     ' branch.
                     If wcrow > 0 AndAlso Strings.Left(wcrecord("ch_updatedate"), 8) <> Strings.Left(lDb.Rows(wcrow - 1)("ch_updatedate"), 8) Then
-                        ChatYmdDateInput(Strings.Left(wcrecord("ch_updatedate"), 12), lRow, lSpr.Columns("상대채팅").Index, lRowChk, lRow, ContNum)
+                        ChatYmdDateInput(Strings.Left(wcrecord("ch_updatedate"), 12), lRow, lSpr.Columns("상대채팅").Index, lRowChk, lRow, YmdInputCnt)
                     End If
                     ' Rows whose ch_id equals lUsrRID are the user's own. All others are laid out
                     ' under the sender's name.
@@ -183,9 +182,9 @@ Partial Public Class frmChatting
                                         lSpr.Cells(lRow - 1, lSpr.Columns("내채팅").Index).Font = lChtFont
                                         lSpr.Cells(lRow - 1, lSpr.Columns("내채팅").Index).VerticalAlignment = CellVerticalAlignment.Center
                                         lSpr.Cells(lRow - 1, lSpr.Columns("내채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
-                                        lSpr.Cells(lRow - 1, lSpr.Columns("내채팅").Index).BackColor = pCode
+                                        lSpr.Cells(lRow - 1, lSpr.Columns("내채팅").Index).BackColor = MyBackColor
                                         SetPreferHeight(SprChat, lRow - 1, 0)
-                                        lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).Value = lAtNm
+                                        lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).Value = lTimeText
                                         ' Clearing the time on the row above leaves it only on the
                                         ' last bubble of a same-minute run.
                                         lSpr.Cells(lRow - 2, lSpr.Columns("상대채팅").Index).Value = ""
@@ -195,7 +194,7 @@ Partial Public Class frmChatting
                                         ' The next call reads this value back from the last used
                                         ' row to know where to resume fetching.
                                         lSpr.Cells(lRow - 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                        lSpr.Rows(lRow - 1).Tag = lChtMessage
+                                        lSpr.Rows(lRow - 1).Tag = lFileAuto
                                     End If
                                 Else
                                     If Not GuideChatmessageCheck(wcrecord("ch_etc1"), lRow, lSpr.Columns("상대채팅").Index, MainMessage, MainAuto, 0) Then
@@ -208,15 +207,15 @@ Partial Public Class frmChatting
                                         lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).Font = lChtFont
                                         lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).VerticalAlignment = CellVerticalAlignment.Center
                                         lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
-                                        lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).BackColor = pCode
+                                        lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).BackColor = MyBackColor
                                         SetPreferHeight(SprChat, lRow, 0)
-                                        lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = lAtNm
+                                        lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = lTimeText
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).Value = ""
                                         lSpr.Cells(lRow, lSpr.Columns("내채팅카운트").Index).Value = MainAtCnt
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                         lSpr.Cells(lRow, lSpr.Columns("Auto").Index).Value = MainAuto
-                                        lSpr.Rows(lRow).Tag = lChtMessage
+                                        lSpr.Rows(lRow).Tag = lFileAuto
                                     End If
                                 End If
                             Else
@@ -230,20 +229,20 @@ Partial Public Class frmChatting
                                     lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).Font = lChtFont
                                     lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).VerticalAlignment = CellVerticalAlignment.Center
                                     lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
-                                    lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).BackColor = pCode
+                                    lSpr.Cells(lRow, lSpr.Columns("내채팅").Index).BackColor = MyBackColor
                                     SetPreferHeight(SprChat, lRow, 0)
-                                    lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = lAtNm
+                                    lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = lTimeText
                                     lSpr.Cells(lRow, lSpr.Columns("내채팅카운트").Index).Value = MainAtCnt
                                     lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
                                     lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                     lSpr.Cells(lRow, lSpr.Columns("Auto").Index).Value = MainAuto
-                                    lSpr.Rows(lRow).Tag = lChtMessage
+                                    lSpr.Rows(lRow).Tag = lFileAuto
                                 End If
                             End If
                         Else
                             ' The first own message of a batch always gets a date row at lRowChk
                             ' and its bubble directly below.
-                            ChatYmdDateInput(Strings.Left(wcrecord("ch_updatedate"), 12), lRowChk, lSpr.Columns("상대채팅").Index, lRowChk, lRow, ContNum)
+                            ChatYmdDateInput(Strings.Left(wcrecord("ch_updatedate"), 12), lRowChk, lSpr.Columns("상대채팅").Index, lRowChk, lRow, YmdInputCnt)
                             If Not GuideChatmessageCheck(wcrecord("ch_etc1"), lRowChk + 1, lSpr.Columns("상대채팅").Index, MainMessage, MainAuto, 0) Then
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅").Index).ColumnSpan = 3
                                 If lReply > 0 Then
@@ -254,20 +253,20 @@ Partial Public Class frmChatting
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅").Index).Font = lChtFont
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅").Index).VerticalAlignment = CellVerticalAlignment.Center
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
-                                lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅").Index).BackColor = pCode
+                                lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅").Index).BackColor = MyBackColor
                                 SetPreferHeight(SprChat, lRowChk + 1, 0)
-                                lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Value = lAtNm
+                                lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Value = lTimeText
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("내채팅카운트").Index).Value = MainAtCnt
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                 lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                lSpr.Rows(lRowChk + 1).Tag = lChtMessage
+                                lSpr.Rows(lRowChk + 1).Tag = lFileAuto
                             End If
                         End If
                     Else
-                        ' lastName is written on the name row above each new block of another
+                        ' senderName is written on the name row above each new block of another
                         ' user's messages.
-                        Dim lastName As String = wcrecord("ch_username")
+                        Dim senderName As String = wcrecord("ch_username")
                         If wcrow > 0 Then
                             If wcrecord("ch_id") = lDb.Rows(wcrow - 1)("ch_id") Then
                                 '이전 값과 Id 같음.
@@ -277,7 +276,7 @@ Partial Public Class frmChatting
                                             lRow = lRow + 1
                                             ' This adds one row once a message of the batch opened
                                             ' a new name block.
-                                            If WhiteConclu > 0 Then
+                                            If NameRowCount > 0 Then
                                                 lRow = lRow + 1
                                             End If
                                         End If
@@ -288,15 +287,15 @@ Partial Public Class frmChatting
                                         End If
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).Value = MainMessage
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).Font = lChtFont
-                                        lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).BackColor = pCodeB
+                                        lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅").Index).BackColor = OtherBackColor
                                         SetPreferHeight(SprChat, lRow - 1, 0)
-                                        lSpr.Cells(lRow - 1, lSpr.Columns("상대입력시간").Index).Value = lAtNm
+                                        lSpr.Cells(lRow - 1, lSpr.Columns("상대입력시간").Index).Value = lTimeText
                                         lSpr.Cells(lRow - 2, lSpr.Columns("상대입력시간").Index).Value = ""
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대입력시간").Index).HorizontalAlignment = CellHorizontalAlignment.Left
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대입력시간").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                         lSpr.Cells(lRow - 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                        lSpr.Rows(lRow - 1).Tag = lChtMessage
+                                        lSpr.Rows(lRow - 1).Tag = lFileAuto
                                     End If
                                 Else
                                     ' This is the same sender but a different minute, or the
@@ -308,7 +307,7 @@ Partial Public Class frmChatting
                                             lRowChk = lRowChk + 1
                                         End If
                                         lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
-                                        lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).Value = lastName
+                                        lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).Value = senderName
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
                                         If lReply > 0 Then
                                             lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).CellType = ReadOnlyCell
@@ -316,17 +315,17 @@ Partial Public Class frmChatting
                                         End If
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Value = MainMessage
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Font = lChtFont
-                                        lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).BackColor = pCodeB
+                                        lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).BackColor = OtherBackColor
                                         SetPreferHeight(SprChat, lRowChk + 1, 0)
-                                        lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).Value = lAtNm
+                                        lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).Value = lTimeText
 
                                         lSpr.Cells(lRowChk, lSpr.Columns("상대입력시간").Index).Value = ""
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).HorizontalAlignment = CellHorizontalAlignment.Left
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                        lSpr.Rows(lRowChk + 1).Tag = lChtMessage
-                                        WhiteConclu = WhiteConclu + 1
+                                        lSpr.Rows(lRowChk + 1).Tag = lFileAuto
+                                        NameRowCount = NameRowCount + 1
                                     End If
                                 End If
                             Else
@@ -334,7 +333,7 @@ Partial Public Class frmChatting
                                 ' at lRowChk, with the bubble below it.
                                 If Not GuideChatmessageCheck(wcrecord("ch_etc1"), lRowChk + 1, lSpr.Columns("상대채팅").Index, MainMessage, MainAuto, 0) Then
                                     lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
-                                    lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).Value = lastName
+                                    lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).Value = senderName
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
                                     If lReply > 0 Then
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).CellType = ReadOnlyCell
@@ -342,15 +341,15 @@ Partial Public Class frmChatting
                                     End If
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Value = MainMessage
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Font = lChtFont
-                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).BackColor = pCodeB
+                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).BackColor = OtherBackColor
                                     SetPreferHeight(SprChat, lRowChk + 1, 0)
-                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).Value = lAtNm
+                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).Value = lTimeText
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).HorizontalAlignment = CellHorizontalAlignment.Left
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).VerticalAlignment = CellVerticalAlignment.Bottom
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                    lSpr.Rows(lRowChk + 1).Tag = lChtMessage
-                                    WhiteConclu = WhiteConclu + 1
+                                    lSpr.Rows(lRowChk + 1).Tag = lFileAuto
+                                    NameRowCount = NameRowCount + 1
                                 End If
                             End If
                         Else
@@ -359,12 +358,12 @@ Partial Public Class frmChatting
                             ' whether it continues what is already on the grid. lPreChk starts at
                             ' 0 and is read after the call; 1 means a name row is added before the
                             ' bubble.
-                            If OtherPreChatTimeCompare(MainAuto, GroupChatting, lastName, ComChatGubun, lastName, lPreChk) Then
+                            If OtherPreChatTimeCompare(MainAuto, GroupChatting, senderName, ComChatGubun, senderName, lPreChk) Then
                                 If Not GuideChatmessageCheck(wcrecord("ch_etc1"), lRow, lSpr.Columns("상대채팅").Index, MainMessage, MainAuto, 0) Then
                                     If lPreChk = 1 Then
                                         lRow = lRow + 1
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
-                                        lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = lastName
+                                        lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = senderName
                                         lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
                                         If lReply > 0 Then
                                             lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅").Index).CellType = ReadOnlyCell
@@ -372,13 +371,13 @@ Partial Public Class frmChatting
                                         End If
                                         lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅").Index).Value = MainMessage
                                         lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅").Index).Font = lChtFont
-                                        lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅").Index).BackColor = pCodeB
+                                        lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅").Index).BackColor = OtherBackColor
                                         SetPreferHeight(SprChat, lRow + 1, 0)
-                                        lSpr.Cells(lRow + 1, lSpr.Columns("상대입력시간").Index).Value = lAtNm
+                                        lSpr.Cells(lRow + 1, lSpr.Columns("상대입력시간").Index).Value = lTimeText
                                         lSpr.Cells(lRow, lSpr.Columns("상대입력시간").Index).Value = ""
                                         lSpr.Cells(lRow + 1, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                         lSpr.Cells(lRow + 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                        lSpr.Rows(lRow + 1).Tag = lChtMessage
+                                        lSpr.Rows(lRow + 1).Tag = lFileAuto
                                     Else
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
                                         If lReply > 0 Then
@@ -387,13 +386,13 @@ Partial Public Class frmChatting
                                         End If
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Value = MainMessage
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).Font = lChtFont
-                                        lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).BackColor = pCodeB
+                                        lSpr.Cells(lRow, lSpr.Columns("상대채팅").Index).BackColor = OtherBackColor
                                         SetPreferHeight(SprChat, lRow, 0)
-                                        lSpr.Cells(lRow, lSpr.Columns("상대입력시간").Index).Value = lAtNm
+                                        lSpr.Cells(lRow, lSpr.Columns("상대입력시간").Index).Value = lTimeText
                                         lSpr.Cells(lRow - 1, lSpr.Columns("상대입력시간").Index).Value = ""
                                         lSpr.Cells(lRow, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                         lSpr.Cells(lRow, lSpr.Columns("Auto").Index).Value = MainAuto
-                                        lSpr.Rows(lRow).Tag = lChtMessage
+                                        lSpr.Rows(lRow).Tag = lFileAuto
                                     End If
                                 End If
                             Else
@@ -401,7 +400,7 @@ Partial Public Class frmChatting
                                 ' name goes at lRowChk and the bubble below it.
                                 If Not GuideChatmessageCheck(wcrecord("ch_etc1"), lRowChk, lSpr.Columns("상대채팅").Index, MainMessage, MainAuto, 0) Then
                                     lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
-                                    lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).Value = lastName
+                                    lSpr.Cells(lRowChk, lSpr.Columns("상대채팅").Index).Value = senderName
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).ColumnSpan = 3
                                     If lReply > 0 Then
                                         lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).CellType = ReadOnlyCell
@@ -409,14 +408,14 @@ Partial Public Class frmChatting
                                     End If
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Value = MainMessage
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).Font = lChtFont
-                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).BackColor = pCodeB
+                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅").Index).BackColor = OtherBackColor
                                     SetPreferHeight(SprChat, lRowChk + 1, 0)
-                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).Value = lAtNm
+                                    lSpr.Cells(lRowChk + 1, lSpr.Columns("상대입력시간").Index).Value = lTimeText
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("상대채팅카운트").Index).Value = MainAtCnt
                                     lSpr.Cells(lRowChk + 1, lSpr.Columns("Auto").Index).Value = MainAuto
-                                    lSpr.Rows(lRowChk + 1).Tag = lChtMessage
+                                    lSpr.Rows(lRowChk + 1).Tag = lFileAuto
                                     ' This message took a name row plus a bubble row.
-                                    WhiteConclu = WhiteConclu + 1
+                                    NameRowCount = NameRowCount + 1
                                 End If
                             End If
                         End If
@@ -424,9 +423,9 @@ Partial Public Class frmChatting
                 Next
                 SprChat.ResumeLayout()
                 ' Drops the reserved rows that no message used.
-                lSpr.RowCount = lSpr.GetLastNonEmptyRow(1) + 1
+                lSpr.RowCount = lSpr.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
                 ' Scrolls so the newest row is at the top of the viewport.
-                SprChat.SetViewportTopRow(0, lSpr.GetLastNonEmptyRow(1))
+                SprChat.SetViewportTopRow(0, lSpr.GetLastNonEmptyRow(NonEmptyItemFlag.Data))
                 ' Pending window messages are processed here, so other handlers can run before
                 ' this method returns.
                 Application.DoEvents()
