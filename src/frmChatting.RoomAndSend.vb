@@ -372,8 +372,7 @@ Partial Public Class frmChatting
         Dim DT As DataTable
         chatstring = " SELECT AUTO_INCREMENT AS lastauto FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'chatfile' AND TABLE_SCHEMA = 'cs2002'"
         DT = My_SELECT(myCon, chatstring, WSREC.DBDir)
-        GetNextChatfileAuto = DT.Rows(0)("lastauto")
-        Return GetNextChatfileAuto
+        Return DT.Rows(0)("lastauto")
     End Function
 
     ''' <summary>
@@ -384,8 +383,7 @@ Partial Public Class frmChatting
         Dim DT As DataTable
         chatstring = String.Format(" SELECT chf_auto FROM chatfile WHERE chf_chauto = '{0}' ", ChAuto)
         DT = My_SELECT(myCon, chatstring, WSREC.DBDir)
-        GetChatfileAuto = DT.Rows(0)("chf_auto")
-        Return GetChatfileAuto
+        Return DT.Rows(0)("chf_auto")
     End Function
 
 
@@ -404,7 +402,7 @@ Partial Public Class frmChatting
             SQL = " SELECT * FROM chatuserinfo WHERE chu_userid <> '" & EscapeSql(_localUserId) & "' AND chu_chlauto = '" & ChlAuto & "' "
             SQL += " AND chu_gubun =  '" & ComChatG & "' AND chu_groupgubun = '" & chl_GG & "' AND chu_dc = '0' "
             dt = My_SELECT(myCon, SQL, WSREC.DBDir)
-            oUsrRExitCheck = If(dt.Rows.Count = 0, True, False)
+            oUsrRExitCheck = (dt.Rows.Count = 0)
             dt.Dispose()
         End If
     End Function
@@ -418,16 +416,15 @@ Partial Public Class frmChatting
     Private Sub ChatInput(ByVal ChatText As String, ByVal LastRow As Integer, ByVal GroupChatting As Boolean, ByVal ComChatGubun As Boolean, ByVal FileSend As Boolean, Optional ByRef FileChatAuto As Integer = 0, Optional ByRef FileChatRow As Integer = 0) ' ChatText전송내역, lastrow마지막라인, GroupChatting그룹 채팅 여부, ComChatGubun 컴퓨터채팅여부
         Dim LastDoneRow As Integer ' 챗팅자료 업데이트 셀
         Dim ChatAuto As Integer
-        Dim SendDate As String
-        Dim SendTime As String
+        Dim TimeText As String
+        Dim UnreadText As String
         Dim sDate As String
         Dim LBackColor As System.Drawing.Color = Color.FromArgb(210, 234, 240)
-        Dim RBackColor As System.Drawing.Color = Color.FromArgb(251, 146, 98)
-        Dim Font_Size As Integer = My.Settings.ChatFontsize
-        Dim ChatFont As New System.Drawing.Font("굴림", Font_Size)
-        Dim ViaFile As String = ""
-        Dim rntypeid As String = ""
-        Dim rntype As FarPoint.Win.Spread.CellType.RichTextCellType = New FarPoint.Win.Spread.CellType.RichTextCellType With {
+        Dim FileBackColor As System.Drawing.Color = Color.FromArgb(251, 146, 98)
+        Dim ChatFont As New System.Drawing.Font("굴림", My.Settings.ChatFontsize)
+        Dim FileAuto As String = ""
+        Dim replyAuto As String = ""
+        Dim replyCellType As FarPoint.Win.Spread.CellType.RichTextCellType = New FarPoint.Win.Spread.CellType.RichTextCellType With {
             .Multiline = True,
             .WordWrap = True,
             .ReadOnly = True,
@@ -444,7 +441,7 @@ Partial Public Class frmChatting
         ' txtReply.Tag holds the id of the message being replied to. Appending "" turns Nothing
         ' into "" before the test.
         If Trim(Me.txtReply.Tag & "") <> "" Then
-            rntypeid = Me.txtReply.Tag
+            replyAuto = Me.txtReply.Tag
         End If
         With SprChat.Sheets(0)
             ' Layout stays suspended for the whole update until ResumeLayout at the end.
@@ -452,37 +449,37 @@ Partial Public Class frmChatting
             sDate = ServerDateNow()
             ' The message is stored before any cell is written. The server time in sDate is used
             ' for both storage and the date check.
-            ChatSave(ChlAuto, sDate, GroupChatting, ComChatGubun, ChatAuto, ChatText, FileSend, ViaFile, rntypeid)
+            ChatSave(ChlAuto, sDate, GroupChatting, ComChatGubun, ChatAuto, ChatText, FileSend, FileAuto, replyAuto)
             If FileSend Then FileChatAuto = ChatAuto
-            ' Only the first 12 characters are passed on, which is the length ChatYmdDateInput
-            ' needs to draw a separator.
-            SendDate = ChatDateFormat(Microsoft.VisualBasic.Left(sDate, 12))
+            ' Only the first 12 characters are passed on, which is the length ChatDateFormat
+            ' needs to give a time.
+            TimeText = ChatDateFormat(Microsoft.VisualBasic.Left(sDate, 12))
             ' Shows the member count minus one, and blank when the sender is the only member.
             ' Example: 3 members gives "2".
-            SendTime = If(ChatUserCountRead(ChlAuto, GroupChatting, ComChatGubun) - 1 = 0, "", ChatUserCountRead(ChlAuto, GroupChatting, ComChatGubun) - 1)
+            UnreadText = If(ChatUserCountRead(ChlAuto, GroupChatting, ComChatGubun) - 1 = 0, "", ChatUserCountRead(ChlAuto, GroupChatting, ComChatGubun) - 1)
             ' The reply text is built after ChatSave, so only the display gets the reply content.
-            If Not rntypeid = "" Then ChatText = ReplyContent(Val(rntypeid), ChatText)
+            If Not replyAuto = "" Then ChatText = ReplyContent(Val(replyAuto), ChatText)
             If PreDateChk(ChlAuto, ChatAuto, Microsoft.VisualBasic.Left(sDate, 12), GroupChatting, False, ComChatGubun) Then ' 채팅 날자 확인
                 .RowCount += 1
-                If Not rntypeid = "" Then
+                If Not replyAuto = "" Then
                     ' Reply rows use a read-only rich text cell and keep the replied id in
                     ' ReplyAuto.
-                    .Cells(LastRow, .Columns("내채팅").Index).CellType = rntype 'reply
-                    .Cells(LastRow, .Columns("ReplyAuto").Index).Value = rntypeid 'reply
+                    .Cells(LastRow, .Columns("내채팅").Index).CellType = replyCellType 'reply
+                    .Cells(LastRow, .Columns("ReplyAuto").Index).Value = replyAuto 'reply
                 End If
                 .Cells(LastRow, .Columns("내채팅").Index).ColumnSpan = 3
                 .Cells(LastRow, .Columns("내채팅").Index).Value = ChatText
                 .Cells(LastRow, .Columns("내채팅").Index).Font = ChatFont
-                .Cells(LastRow, .Columns("내채팅카운트").Index).Value = SendTime
+                .Cells(LastRow, .Columns("내채팅카운트").Index).Value = UnreadText
                 .Cells(LastRow, .Columns("내채팅").Index).VerticalAlignment = CellVerticalAlignment.Center
                 .Cells(LastRow, .Columns("내채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
                 SetPreferHeight(SprChat, LastRow, 0)
-                ChatDateInput(LastRow, SendDate, ChatAuto, True)
-                ' File sends replace the background with RBackColor and keep ViaFile in the row
+                ChatDateInput(LastRow, TimeText, ChatAuto, True)
+                ' File sends replace the background with FileBackColor and keep FileAuto in the row
                 ' Tag.
                 If FileSend Then
-                    .Rows(LastRow).Tag = ViaFile
-                    .Cells(LastRow, .Columns("내채팅").Index).BackColor = RBackColor
+                    .Rows(LastRow).Tag = FileAuto
+                    .Cells(LastRow, .Columns("내채팅").Index).BackColor = FileBackColor
                 Else
                     .Cells(LastRow, .Columns("내채팅").Index).BackColor = LBackColor
                 End If
@@ -494,22 +491,22 @@ Partial Public Class frmChatting
                     LastDoneRow += 1
                 End If
                 .RowCount += 2
-                If Not rntypeid = "" Then
-                    .Cells(LastDoneRow, .Columns("내채팅").Index).CellType = rntype 'reply
-                    .Cells(LastDoneRow, .Columns("ReplyAuto").Index).Value = rntypeid 'reply
+                If Not replyAuto = "" Then
+                    .Cells(LastDoneRow, .Columns("내채팅").Index).CellType = replyCellType 'reply
+                    .Cells(LastDoneRow, .Columns("ReplyAuto").Index).Value = replyAuto 'reply
                 End If
                 .Cells(LastDoneRow, .Columns("내채팅").Index).ColumnSpan = 3
                 .Cells(LastDoneRow, .Columns("내채팅").Index).Value = ChatText
                 .Cells(LastDoneRow, .Columns("내채팅").Index).Font = ChatFont
-                .Cells(LastDoneRow, .Columns("내채팅카운트").Index).Value = SendTime
+                .Cells(LastDoneRow, .Columns("내채팅카운트").Index).Value = UnreadText
                 .Cells(LastDoneRow, .Columns("내채팅").Index).VerticalAlignment = CellVerticalAlignment.Center
                 .Cells(LastDoneRow, .Columns("내채팅").Index).HorizontalAlignment = CellHorizontalAlignment.Right
                 .Cells(LastDoneRow, .Columns("내채팅").Index).BackColor = LBackColor
                 SetPreferHeight(SprChat, LastDoneRow, 0)
-                ChatDateInput(LastDoneRow, SendDate, ChatAuto, False)
+                ChatDateInput(LastDoneRow, TimeText, ChatAuto, False)
                 If FileSend Then
-                    .Rows(LastDoneRow).Tag = ViaFile
-                    .Cells(LastDoneRow, .Columns("내채팅").Index).BackColor = RBackColor
+                    .Rows(LastDoneRow).Tag = FileAuto
+                    .Cells(LastDoneRow, .Columns("내채팅").Index).BackColor = FileBackColor
                 Else
                     .Cells(LastDoneRow, .Columns("내채팅").Index).BackColor = LBackColor
                 End If
