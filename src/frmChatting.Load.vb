@@ -198,16 +198,15 @@ Partial Public Class frmChatting
 
         Dim sqlstr As String
         Dim dt As DataTable
-        Dim datefind As String
+        Dim fileAuto As String
         Dim lcolor As Color = Color.FromArgb(210, 234, 240)             '내채팅 색
         Dim rcolor As Color = Color.FromArgb(252, 230, 212)             '상대편채팅 색
         Dim lGubun As String = If(GroupChatting = True, "1", "0")
         Dim cGubun As String = If(ComChatGubun = True, "1", "0")    '지점전송 체크
-        Dim iCr As String = ""
-        Dim ChatFontSize As Integer = My.Settings.ChatFontsize
-        Dim newFont As New System.Drawing.Font("굴림", ChatFontSize)
+        Dim oldestAuto As String = ""
+        Dim newFont As New System.Drawing.Font("굴림", My.Settings.ChatFontsize)
         Dim CommentFore As Color = Color.FromArgb(251, 146, 98)
-        Dim etc2 As String
+        Dim senderName As String
 
         '스프레드 등록 마지막 auto(정렬)
         With SprChat.Sheets(0)
@@ -215,7 +214,7 @@ Partial Public Class frmChatting
             ' message already shown. Separator, spacer and name rows have no Auto and are skipped.
             For i As Integer = 0 To .RowCount - 1
                 If .Cells(i, .Columns("Auto").Index).Value IsNot Nothing Then
-                    iCr = .Cells(i, .Columns("Auto").Index).Value
+                    oldestAuto = .Cells(i, .Columns("Auto").Index).Value
                     Exit For
                 End If
             Next
@@ -230,11 +229,11 @@ Partial Public Class frmChatting
         sqlstr &= vbLf & " ON ch_auto = chr_chauto "
         sqlstr &= vbLf & " WHERE ch_chlauto = " & Chlauto & " "
 
-        If Not iCr = "" Then
+        If Not oldestAuto = "" Then
             ' Only messages older than the oldest shown one are fetched, so each call loads the
             ' next 25 further back. With an empty sheet there is no bound and the newest 25 are
             ' read.
-            sqlstr &= vbLf & " AND ch_auto < '" & iCr & "' "
+            sqlstr &= vbLf & " AND ch_auto < '" & oldestAuto & "' "
         End If
         sqlstr &= vbLf & " AND ch_gubun = '" & cGubun & "' "
         sqlstr &= vbLf & " AND ch_groupgubun = '" & lGubun & "' "
@@ -253,7 +252,7 @@ Partial Public Class frmChatting
                 ' Layout stays suspended while rows are inserted one at a time at the top.
                 SprChat.SuspendLayout()
                 PrechatReading = True
-                Dim iCount As String
+                Dim olderSenderId As String
                 Dim iContent As String
                 Dim iconTime As String
                 Dim chkDate As String
@@ -263,19 +262,19 @@ Partial Public Class frmChatting
                 Dim iYmd2 As String
                 Dim iAutoValue As Integer
                 ' Row count before this page is added, used to keep the scroll position.
-                Dim TopRowIndex As Integer = .RowCount
+                Dim RowCountBefore As Integer = .RowCount
                 Dim iReplyAuto As Integer
                 Dim iReplyCheck As Boolean = False
-                Dim mName As String
+                Dim senderId As String
                 Dim rd As DataRow
                 ' One read-only rich text cell type is shared by every reply bubble in this page.
                 Dim CellReply As New FarPoint.Win.Spread.CellType.RichTextCellType With {.Multiline = True, .WordWrap = True, .ReadOnly = True, .MaxLength = 9999999}
                 For i As Integer = 0 To dt.Rows.Count - 1
                     rd = dt.Rows(i)
-                    mName = rd("ch_id")    '누군지 확인용
+                    senderId = rd("ch_id")    '누군지 확인용
                     ' Results come newest first, so row i+1 is the older message that will sit
                     ' directly above this one once it is prepended.
-                    iCount = If(i = dt.Rows.Count - 1, "", dt.Rows(i + 1).Item("ch_id"))    '전자와 후자가 같은 사람인지 확인 
+                    olderSenderId = If(i = dt.Rows.Count - 1, "", dt.Rows(i + 1).Item("ch_id"))    '전자와 후자가 같은 사람인지 확인 
                     iContent = rd("ch_content")
                     iconTime = ChatDateFormat(Strings.Left(rd("ch_updatedate"), 12))
                     iAutoValue = rd("ch_auto")
@@ -292,7 +291,7 @@ Partial Public Class frmChatting
                     chkDate = Strings.Left(rd("ch_updatedate"), 12)
                     iYmd = Strings.Left(rd("ch_updatedate"), 8)
                     iYmd2 = If(i = dt.Rows.Count - 1, "", Strings.Left(dt.Rows(i + 1).Item("ch_updatedate"), 8))
-                    datefind = Trim(rd("ch_etc2") & "")
+                    fileAuto = Trim(rd("ch_etc2") & "")
 
                     ' A non-empty ch_etc3 marks a reply even if Val yields 0. A positive value is
                     ' also kept in the ReplyAuto column.
@@ -311,7 +310,7 @@ Partial Public Class frmChatting
 
                     ' A non-empty ch_etc2 gives both sides the same orange. The value is also
                     ' stored in the row Tag.
-                    If Not datefind = "" Then
+                    If Not fileAuto = "" Then
                         lcolor = Color.FromArgb(251, 146, 98)
                         rcolor = Color.FromArgb(251, 146, 98)
                     Else
@@ -328,9 +327,9 @@ Partial Public Class frmChatting
                         GoTo Chk
                     End If
 
-                    If mName = lUsrRID Then
+                    If senderId = lUsrRID Then
 
-                        If mName = iCount Then
+                        If senderId = olderSenderId Then
 
                             ' Same sender and same minute as the message above means one row with
                             ' no gap. Otherwise a blank spacer row is added above the bubble.
@@ -356,7 +355,7 @@ Partial Public Class frmChatting
                                 .Cells(0, .Columns("상대채팅").Index).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
                                 .Cells(0, .Columns("Auto").Index).Value = iAutoValue
                                 If iReplyAuto > 0 Then .Cells(0, .Columns("ReplyAuto").Index).Value = iReplyAuto
-                                .Rows(0).Tag = datefind
+                                .Rows(0).Tag = fileAuto
                             Else
                                 .AddRows(0, 2)
                                 .Cells(1, .Columns("내채팅").Index).ColumnSpan = 3
@@ -374,7 +373,7 @@ Partial Public Class frmChatting
                                 .Cells(1, .Columns("상대채팅").Index).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
                                 .Cells(1, .Columns("Auto").Index).Value = iAutoValue
                                 If iReplyAuto > 0 Then .Cells(1, .Columns("ReplyAuto").Index).Value = iReplyAuto
-                                .Rows(1).Tag = datefind
+                                .Rows(1).Tag = fileAuto
                             End If
                         Else
                             .AddRows(0, 2)
@@ -393,12 +392,12 @@ Partial Public Class frmChatting
                             .Cells(1, .Columns("상대채팅").Index).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
                             .Cells(1, .Columns("Auto").Index).Value = iAutoValue
                             If iReplyAuto > 0 Then .Cells(1, .Columns("ReplyAuto").Index).Value = iReplyAuto
-                            .Rows(1).Tag = datefind
+                            .Rows(1).Tag = fileAuto
                         End If
                     Else
-                        etc2 = rd("ch_username")
+                        senderName = rd("ch_username")
 
-                        If mName = iCount Then
+                        If senderId = olderSenderId Then
 
                             ' For other users, a run by one sender within one minute shares a
                             ' single name row. A new run gets a spacer row, a name row and then
@@ -421,11 +420,11 @@ Partial Public Class frmChatting
                                 .Cells(0, .Columns("상대입력시간").Index).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
                                 .Cells(0, .Columns("Auto").Index).Value = iAutoValue
                                 If iReplyAuto > 0 Then .Cells(0, .Columns("ReplyAuto").Index).Value = iReplyAuto
-                                .Rows(0).Tag = datefind
+                                .Rows(0).Tag = fileAuto
                             Else
                                 .AddRows(0, 3)
                                 .Cells(1, .Columns("상대채팅").Index).ColumnSpan = 3
-                                .Cells(1, .Columns("상대채팅").Index).Value = etc2
+                                .Cells(1, .Columns("상대채팅").Index).Value = senderName
                                 .Cells(2, .Columns("상대채팅").Index).ColumnSpan = 3
                                 If iReplyCheck Then .Cells(2, .Columns("상대채팅").Index).CellType = CellReply
                                 .Cells(2, .Columns("상대채팅").Index).Value = iContent
@@ -441,12 +440,12 @@ Partial Public Class frmChatting
                                 .Cells(2, .Columns("상대입력시간").Index).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
                                 .Cells(2, .Columns("Auto").Index).Value = iAutoValue
                                 If iReplyAuto > 0 Then .Cells(2, .Columns("ReplyAuto").Index).Value = iReplyAuto
-                                .Rows(2).Tag = datefind
+                                .Rows(2).Tag = fileAuto
                             End If
                         Else
                             .AddRows(0, 3)
                             .Cells(1, .Columns("상대채팅").Index).ColumnSpan = 3
-                            .Cells(1, .Columns("상대채팅").Index).Value = etc2
+                            .Cells(1, .Columns("상대채팅").Index).Value = senderName
                             .Cells(2, .Columns("상대채팅").Index).ColumnSpan = 3
                             If iReplyCheck Then .Cells(2, .Columns("상대채팅").Index).CellType = CellReply
                             .Cells(2, .Columns("상대채팅").Index).Value = iContent
@@ -462,7 +461,7 @@ Partial Public Class frmChatting
                             .Cells(2, .Columns("상대입력시간").Index).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
                             .Cells(2, .Columns("Auto").Index).Value = iAutoValue
                             If iReplyAuto > 0 Then .Cells(2, .Columns("ReplyAuto").Index).Value = iReplyAuto
-                            .Rows(2).Tag = datefind
+                            .Rows(2).Tag = fileAuto
 
                         End If
                     End If
@@ -487,9 +486,9 @@ Chk:
 
                 ' On the first load (ScrollTopCount = 0) the view jumps to the last data row so
                 ' the newest message shows. On later pages the rows added are RowCount -
-                ' TopRowIndex, so the row that was on top stays on top; e.g. 40 rows before and 30
+                ' RowCountBefore, so the row that was on top stays on top; e.g. 40 rows before and 30
                 ' added puts row 30 at the top.
-                SprChat.SetViewportTopRow(0, If(ScrollTopCount = 0, .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data), .RowCount - TopRowIndex))
+                SprChat.SetViewportTopRow(0, If(ScrollTopCount = 0, .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data), .RowCount - RowCountBefore))
                 SprChat.ResumeLayout()
                 PrechatReading = False
             Else
