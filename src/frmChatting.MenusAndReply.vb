@@ -271,8 +271,6 @@ Partial Public Class frmChatting
     End Sub
 
     Private Sub tsmChatCopy_Click(sender As Object, e As EventArgs) Handles tsmChatCopy.Click
-        Dim Cht As String
-
         Dim Sheet As SheetView = SprChat.Sheets(0)
         If Sheet.Cells(Sheet.ActiveRowIndex, Sheet.ActiveColumnIndex).Value <> "" Then
 
@@ -282,9 +280,7 @@ Partial Public Class frmChatting
             ' Reply rows copy the reply text from chatmessage. Other rows copy the cell's
             ' displayed text.
             If ReplyAuto > 0 Then
-                Cht = ReplyTextRead(ChAuto, ReplyAuto)
-
-                System.Windows.Clipboard.SetText(Cht)
+                System.Windows.Clipboard.SetText(ReplyTextRead(ChAuto, ReplyAuto))
             Else
                 System.Windows.Clipboard.SetText(Sheet.Cells(Sheet.ActiveRowIndex, Sheet.ActiveColumnIndex).Text)
             End If
@@ -330,7 +326,7 @@ Partial Public Class frmChatting
 
         Dim strTitle As String = ""
         Dim strcontent As String = ""
-        Dim strRCont2 As String = ""
+        Dim RContDot As String = ""
 
         Dim strSql As String
 
@@ -348,11 +344,11 @@ Partial Public Class frmChatting
                 strcontent = strcontent.Replace(vbCrLf, "")
 
                 If strcontent.Length > 20 Then
-                    strRCont2 = "..."
+                    RContDot = "..."
                 End If
 
                 With txtReply
-                    .Text = strTitle + vbCrLf + Strings.Left(strcontent, 20) + strRCont2
+                    .Text = strTitle + vbCrLf + Strings.Left(strcontent, 20) + RContDot
                     ' The Tag keeps the auto of the message being answered.
                     .Tag = ReplyAuto
 
@@ -396,19 +392,19 @@ Partial Public Class frmChatting
 
             Dim txtbox As New RichTextBox
             Dim FontSizeValue As Integer = My.Settings.ChatFontsize
-            Dim ColonCount As String = ""
+            Dim Divider As String = ""
 
             ' The divider shortens as the font grows, so it keeps roughly the same width: 18 marks
             ' at size 9, 14 at 12, 11 at 14 and 10 at 16. Any other size gets no divider.
             Select Case FontSizeValue
                 Case "9"
-                    ColonCount = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
+                    Divider = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
                 Case "12"
-                    ColonCount = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
+                    Divider = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
                 Case "14"
-                    ColonCount = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
+                    Divider = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
                 Case "16"
-                    ColonCount = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
+                    Divider = "ㅡㅡㅡㅡㅡㅡㅡㅡㅡㅡ"
             End Select
 
             If ReplyCont.Length > 20 Then
@@ -417,7 +413,7 @@ Partial Public Class frmChatting
 
             With txtbox
                 '제목 + vbCrLf + 내용(20자) + ...(20이상일때) + vbclrf + 구분선 + vbCrlf + 답장내용
-                .Text = ReplyTitle + vbCrLf + Strings.Left(ReplyCont, 20) + RContDot + vbCrLf + ColonCount + vbCrLf + Content
+                .Text = ReplyTitle + vbCrLf + Strings.Left(ReplyCont, 20) + RContDot + vbCrLf + Divider + vbCrLf + Content
 
                 '제목부분 폰트사이즈 조절 (폰트 사이즈 -1)
                 .SelectionStart = 0
@@ -426,14 +422,14 @@ Partial Public Class frmChatting
                 .SelectionFont = New Font("굴림", FontSizeValue - 1)
 
                 .SelectionStart = ReplyTitle.Length
-                .SelectionLength = Strings.Left(ReplyCont, 20).Length + RContDot.Length + ColonCount.Length + 2
+                .SelectionLength = Strings.Left(ReplyCont, 20).Length + RContDot.Length + Divider.Length + 2
                 .SelectionColor = Color.Gray
                 .SelectionFont = New Font("굴림", FontSizeValue)
 
                 ' The +3 counts the three line breaks between title, preview, divider and reply.
                 ' For an 8-character title, a 10-character preview and size 9 (18-character
                 ' divider), the reply text starts at 8 + 10 + 0 + 18 + 3 = 39.
-                .SelectionStart = ReplyTitle.Length + Strings.Left(ReplyCont, 20).Length + RContDot.Length + ColonCount.Length + 3
+                .SelectionStart = ReplyTitle.Length + Strings.Left(ReplyCont, 20).Length + RContDot.Length + Divider.Length + 3
                 .SelectionLength = Content.Length
                 .SelectionColor = Color.Black
                 .SelectionFont = New Font("굴림", FontSizeValue)
@@ -472,11 +468,10 @@ Partial Public Class frmChatting
                     If IsNumeric(sheet.Rows(e.Row).Tag) Then
 
                         If sheet.ActiveColumnIndex = sheet.Columns("내채팅").Index Or sheet.ActiveColumnIndex = sheet.Columns("상대채팅").Index Then
-                            ' A span of 3 marks a file message. Its row Tag holds the message auto
-                            ' used for the download.
+                            ' A span of 3 marks a file message. Its row Tag holds the file's chf_auto
+                            ' (the message's ch_etc2) used for the download.
                             If sheet.Cells(sheet.ActiveRowIndex, sheet.ActiveColumnIndex).ColumnSpan = 3 Then
-                                Dim Achauto As Integer = CInt(Val(sheet.Rows(e.Row).Tag))
-                                ChatFileDownload(Achauto)
+                                ChatFileDownload(CInt(Val(sheet.Rows(e.Row).Tag)))
                             End If
                         End If
 
@@ -637,8 +632,6 @@ Partial Public Class frmChatting
     End Sub
 
     Private Sub FontSizeSettingRead()
-        Dim SettingValue As Integer
-
         ' 0 means no size has been chosen yet. The default of 9 is not saved here.
         If My.Settings.ChatFontsize = 0 Then My.Settings.ChatFontsize = 9
         Select Case My.Settings.ChatFontsize
@@ -653,9 +646,7 @@ Partial Public Class frmChatting
                 RbtnFont1.Checked = True
         End Select
 
-        SettingValue = My.Settings.ChatFontsize
-
-        TxtChat.Font = New Font("굴림", SettingValue)
+        TxtChat.Font = New Font("굴림", My.Settings.ChatFontsize)
 
     End Sub
 
@@ -671,13 +662,12 @@ Partial Public Class frmChatting
             Dim SafeFileSize As Integer
             Dim FileName As String
             Dim SafeFileName As String
-            Dim FileAutoNum As Integer
+            Dim FileChatAuto As Integer
             Dim FileChatRow As Integer
 
-            Dim filedate As Date = Date.Today
             ' The expiry shown in the message must match chf_eymd in FileSave: both are today plus
             ' 14 days.
-            URDate = Format(filedate.AddDays(14), "yyyy.MM.dd")
+            URDate = Format(Date.Today.AddDays(14), "yyyy.MM.dd")
 
             With dlg
                 .Title = "전송할 파일 열기 (30MB 이하의 파일을 전송할 수 있습니다.)"
@@ -709,20 +699,20 @@ Partial Public Class frmChatting
 
                         ChatUpdate(ChlAuto, GroupChatting, _localUserId, ComChatGubun, True)
 
-                        Dim FileChatMsg As String, CharRow As Integer
+                        Dim FileChatMsg As String, ChatRow As Integer
 
-                        CharRow = SprChat.Sheets(0).GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
+                        ChatRow = SprChat.Sheets(0).GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
 
                         FileChatMsg = SafeFileName + vbCrLf +
                                       "유효기간: " + URDate + vbCrLf +
                                       "용량 : " + GetFileSize(SafeFileSize) + vbCrLf +
                                       "열기"
 
-                        ' FileSave links the stored file to FileAutoNum and FileChatRow, so the
+                        ' FileSave links the stored file to FileChatAuto and FileChatRow, so the
                         ' chat message must be written first.
-                        ChatInput(FileChatMsg, CharRow, GroupChatting, ComChatGubun, True, FileAutoNum, FileChatRow)
+                        ChatInput(FileChatMsg, ChatRow, GroupChatting, ComChatGubun, True, FileChatAuto, FileChatRow)
 
-                        FileSave(FileName, SafeFileName, SafeFileSize, FileAutoNum, FileChatRow)
+                        FileSave(FileName, SafeFileName, SafeFileSize, FileChatAuto, FileChatRow)
 
                     Next
 
@@ -735,7 +725,7 @@ Partial Public Class frmChatting
 
     Private Sub FileSave(ByVal FilePath As String, ByVal FileName As String, ByVal FileSize As Integer, ByVal FileChatAuto As Integer, ByVal FileChatRow As Integer)
         Dim strExt As String
-        Dim byImg() As Byte
+        Dim fileData() As Byte
         Dim STR As String
         Dim sd, ed As String
 
@@ -755,18 +745,18 @@ Partial Public Class frmChatting
                            Return Nothing
                        End Function
 
-        byImg = FileLoad(FilePath)
+        fileData = FileLoad(FilePath)
         ' Without data no file row is stored, and the message already posted reads as deleted.
-        If byImg Is Nothing Then DeleteFileMsg(FileChatRow) : Exit Sub
+        If fileData Is Nothing Then DeleteFileMsg(FileChatRow) : Exit Sub
 
         strExt = Path.GetExtension(FilePath)
         STR = String.Format(" INSERT INTO chatfile (chf_chauto, chf_gubun, chf_symd, chf_eymd, chf_user, chf_filedata, chf_filename, chf_extension, chf_filesize )
                  VALUES ('{0}', '0', '{1}', '{2}', '{3}', ?, '{4}', '{5}', '{6}' ) ",
                             FileChatAuto, sd, ed, SqlStr(_localUserId, 0), SqlStr(FileName, 0), SqlStr(strExt, 0), FileSize)
 
-        ' The ? placeholder in the statement is filled from byImg. All other values are written
+        ' The ? placeholder in the statement is filled from fileData. All other values are written
         ' into the SQL text.
-        byteToBlobField(myCon, STR, byImg, WSREC.DBDir)
+        byteToBlobField(myCon, STR, fileData, WSREC.DBDir)
         GetChatfileAuto(FileChatAuto)
 
     End Sub
