@@ -32,8 +32,8 @@ Partial Public Class frmChatting
             Dim bFileData As Object = mDt.Rows(0).Item("chf_filedata")
             ' A DBNull in chf_filedata means the file is gone even though its row still exists, so
             ' it gets the same message as a missing row.
-            Dim mBytrData() As Byte = If(IsDBNull(bFileData), Nothing, bFileData)
-            If mBytrData Is Nothing Then
+            Dim mByteData() As Byte = If(IsDBNull(bFileData), Nothing, bFileData)
+            If mByteData Is Nothing Then
                 Msg("해당 파일이 만료되었거나 삭제되었습니다.", MessageBoxButtons.OK, 1, "")
                 mDt.Dispose() : Exit Sub
             End If
@@ -51,8 +51,8 @@ Partial Public Class frmChatting
 
                                            If mDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                                                Try
-                                                   If mBytrData IsNot Nothing Then
-                                                       DecompressFile_FromByte(mBytrData, mDialog.FileName)
+                                                   If mByteData IsNot Nothing Then
+                                                       DecompressFile_FromByte(mByteData, mDialog.FileName)
                                                    Else
                                                        Msg("파일이 존재하지 않습니다.", MessageBoxButtons.OK, 1, "")
                                                        Return False
@@ -102,8 +102,8 @@ Partial Public Class frmChatting
         Return SizeStr
     End Function
 
-    Dim WindowWidth As Integer
-    Dim WindowHeight As Integer
+    Dim HoverRow As Integer
+    Dim HoverColumn As Integer
     Private Sub SprChat_MouseMove(sender As Object, e As MouseEventArgs) Handles SprChat.MouseMove
         ' Mouse moves are ignored until FormOpen is set.
         If FormOpen = False Then : Exit Sub : End If
@@ -123,16 +123,17 @@ Partial Public Class frmChatting
                 fStyle = FontStyle.Underline
                 Dim AfterFont As New Font("굴림", tFontSize, fStyle)
 
-                If WindowWidth > 0 Then
-                    ' Undo the underline on the row highlighted by the previous move. WindowWidth
-                    ' holds that row index, and 0 means nothing has been highlighted yet.
-                    If .Rows(WindowWidth).Tag <> "" Or Trim(.Cells(WindowWidth, .Columns("ReplyAuto").Index).Value) <> "" Then
+                If HoverRow > 0 Then
+                    ' Undo the underline on the row highlighted by the previous move. HoverRow
+                    ' holds that row index (HoverColumn its column), and 0 means nothing has been
+                    ' highlighted yet.
+                    If .Rows(HoverRow).Tag <> "" Or Trim(.Cells(HoverRow, .Columns("ReplyAuto").Index).Value) <> "" Then
                         ' The message text sits in whichever chat cell spans 3 columns, so the
                         ' font change goes to that side's cell only.
-                        If .Cells(WindowWidth, .Columns("내채팅").Index).ColumnSpan = 3 Then
-                            .Cells(WindowWidth, .Columns("내채팅").Index).Font = BeforeFont
-                        ElseIf .Cells(WindowWidth, .Columns("상대채팅").Index).ColumnSpan = 3 Then
-                            .Cells(WindowWidth, .Columns("상대채팅").Index).Font = BeforeFont
+                        If .Cells(HoverRow, .Columns("내채팅").Index).ColumnSpan = 3 Then
+                            .Cells(HoverRow, .Columns("내채팅").Index).Font = BeforeFont
+                        ElseIf .Cells(HoverRow, .Columns("상대채팅").Index).ColumnSpan = 3 Then
+                            .Cells(HoverRow, .Columns("상대채팅").Index).Font = BeforeFont
                         End If
                     End If
                     SprChat.SetCursor(FarPoint.Win.Spread.CursorType.Normal, Cursors.Arrow)
@@ -149,8 +150,8 @@ Partial Public Class frmChatting
                     End If
                     SprChat.SetCursor(FarPoint.Win.Spread.CursorType.Normal, Cursors.Hand)
                     SprChat.SetCursor(FarPoint.Win.Spread.CursorType.LockedCell, Cursors.Hand)
-                    WindowWidth = mCellRange.Row
-                    WindowHeight = mCellRange.Column
+                    HoverRow = mCellRange.Row
+                    HoverColumn = mCellRange.Column
                 End If
 
                 ' A row with a ReplyAuto value is highlighted the same way as a file row.
@@ -162,8 +163,8 @@ Partial Public Class frmChatting
                     End If
                     SprChat.SetCursor(FarPoint.Win.Spread.CursorType.Normal, Cursors.Hand)
                     SprChat.SetCursor(FarPoint.Win.Spread.CursorType.LockedCell, Cursors.Hand)
-                    WindowWidth = mCellRange.Row
-                    WindowHeight = mCellRange.Column
+                    HoverRow = mCellRange.Row
+                    HoverColumn = mCellRange.Column
                 End If
             End If
         End With
@@ -204,8 +205,7 @@ Partial Public Class frmChatting
             ' The same numeric Tag and column 1 or 2 check as delete guards the download.
             If .Rows(.ActiveRowIndex).Tag IsNot Nothing AndAlso IsNumeric(.Rows(.ActiveRowIndex).Tag) = True Then
                 If .ActiveColumnIndex = 1 Or .ActiveColumnIndex = 2 Then
-                    Dim chatauto As Integer = CInt(Val(.Rows(.ActiveRowIndex).Tag))
-                    ChatFileDownload(chatauto)
+                    ChatFileDownload(CInt(Val(.Rows(.ActiveRowIndex).Tag)))
                 End If
             End If
         End With
@@ -242,10 +242,9 @@ Partial Public Class frmChatting
     End Sub
 
     Private Sub TsmCopy_Click(sender As Object, e As EventArgs) Handles TsmCopy.Click
-        Dim tString As String = Trim($"{TxtChat.Text}")
         ' Text that is only whitespace is not copied, but the text that is copied keeps its
         ' spaces.
-        If tString <> "" Then
+        If Trim(TxtChat.Text) <> "" Then
             System.Windows.Clipboard.SetText(TxtChat.Text)
         End If
 
