@@ -90,7 +90,7 @@ Partial Public Class frmMessenger
             End If
         Loop
 
-        Dim sVal As String = ""
+        Dim sBuseoCode As String = ""
         Dim sBuseoMyung As String = ""
 
         COMNAME = My.Computer.Name
@@ -134,17 +134,17 @@ Partial Public Class frmMessenger
         Else
 
             ' Code "0" selects the shared memo board.
-            MemoLoad(SprGongtongMemo, True, CStr(0))
+            MemoLoad(SprGongtongMemo, True, "0")
 
-            ' Department memo and label load only when a department is found. Otherwise sVal and
-            ' sBuseoMyung stay empty and the title shows a blank department.
-            If BuseoChk(LocalComputerRecord.Name, sVal, sBuseoMyung) Then
-                MemoLoad(SprBuseoMemo, False, sVal)
-                LblBuseoMyung.Tag = sVal
+            ' Department memo and label load only when a department is found. Otherwise
+            ' sBuseoCode and sBuseoMyung stay empty and the title shows a blank department.
+            If BuseoChk(LocalComputerRecord.Name, sBuseoCode, sBuseoMyung) Then
+                MemoLoad(SprBuseoMemo, False, sBuseoCode)
+                LblBuseoMyung.Tag = sBuseoCode
                 LblBuseoMyung.Text = sBuseoMyung
             End If
 
-            FormTitle(sVal, sBuseoMyung)
+            FormTitle(sBuseoCode, sBuseoMyung)
 
             TimerMessenger.Interval = 3000
             TimerMessenger.Start()
@@ -183,9 +183,7 @@ Partial Public Class frmMessenger
         With StyleManager1
             .ManagerColorTint = Color.Transparent
             .ManagerStyle = DevComponents.DotNetBar.eStyle.Office2013
-            Dim metroColorParameters As DevComponents.DotNetBar.Metro.ColorTables.MetroColorGeneratorParameters =     'alarmbutton Picture사용위해
-                                    New DevComponents.DotNetBar.Metro.ColorTables.MetroColorGeneratorParameters(Color.White, Color.FromArgb(42, 59, 81))
-            .MetroColorParameters = metroColorParameters
+            .MetroColorParameters = New DevComponents.DotNetBar.Metro.ColorTables.MetroColorGeneratorParameters(Color.White, Color.FromArgb(42, 59, 81))     'alarmbutton Picture사용위해
         End With
     End Sub
 
@@ -258,14 +256,14 @@ Partial Public Class frmMessenger
     Private Sub userLoad(ByVal Symd As String, Optional SearchName As String = "")
 
         Dim sSql As String
-        Dim ds1 As DataTable
+        Dim lTable As DataTable
         Dim sSymd As String
 
-        Dim spi2 As New FarPoint.Win.Spread.CellType.ImageCellType
-        Dim bmp_2 As System.Drawing.Bitmap = Nothing
-        Dim bmp_3 As System.Drawing.Bitmap = Nothing
+        Dim CellImage As New FarPoint.Win.Spread.CellType.ImageCellType
+        Dim bmpOff As System.Drawing.Bitmap = Nothing
+        Dim bmpOn As System.Drawing.Bitmap = Nothing
 
-        CheckImageCellAdd(spi2, bmp_2, bmp_3)
+        CheckImageCellAdd(CellImage, bmpOff, bmpOn)
 
         With sprUserList1.Sheets(0)
 
@@ -306,31 +304,31 @@ Partial Public Class frmMessenger
 
         sSql += " ORDER BY user_id ASC "
 
-        ds1 = My_SELECT(myCon, sSql, WSREC.DBDir)
+        lTable = My_SELECT(myCon, sSql, WSREC.DBDir)
 
         With sprUserList1.Sheets(0)
             ' An empty result leaves the grid cleared with zero rows.
-            If ds1.Rows.Count = 0 Then
-                ds1 = Nothing
+            If lTable.Rows.Count = 0 Then
+                lTable = Nothing
                 Exit Sub
             End If
 
-            If ds1.Rows.Count > 0 Then
+            If lTable.Rows.Count > 0 Then
 
-                .RowCount = ds1.Rows.Count
+                .RowCount = lTable.Rows.Count
 
                 For iRowNum = 0 To .RowCount - 1
-                    .Cells(iRowNum, .Columns("사용자ID").Index).Value = ds1.Rows(iRowNum)("user_id")
-                    .Cells(iRowNum, .Columns("사용자이름").Index).Value = ds1.Rows(iRowNum)("user_name")
-                    .Cells(iRowNum, .Columns("부서").Index).Value = ds1.Rows(iRowNum)("buseo")
-                    .Cells(iRowNum, .Columns("세부부서").Index).Value = ds1.Rows(iRowNum)("sebumyung")
-                    .Cells(iRowNum, .Columns("표시").Index).CellType = spi2
+                    .Cells(iRowNum, .Columns("사용자ID").Index).Value = lTable.Rows(iRowNum)("user_id")
+                    .Cells(iRowNum, .Columns("사용자이름").Index).Value = lTable.Rows(iRowNum)("user_name")
+                    .Cells(iRowNum, .Columns("부서").Index).Value = lTable.Rows(iRowNum)("buseo")
+                    .Cells(iRowNum, .Columns("세부부서").Index).Value = lTable.Rows(iRowNum)("sebumyung")
+                    .Cells(iRowNum, .Columns("표시").Index).CellType = CellImage
 
                     ' The active row gets the second image and every other row the first.
                     If iRowNum = .ActiveRowIndex Then
-                        .Cells(iRowNum, .Columns("표시").Index).Value = bmp_3
+                        .Cells(iRowNum, .Columns("표시").Index).Value = bmpOn
                     Else
-                        .Cells(iRowNum, .Columns("표시").Index).Value = bmp_2
+                        .Cells(iRowNum, .Columns("표시").Index).Value = bmpOff
                     End If
                     modComSpread.BorderSet(sprUserList1.Sheets(0), iRowNum, .Columns("사용자ID").Index, iRowNum, .Columns("세부부서").Index, New FarPoint.Win.ComplexBorderSide(6, Color.FromArgb(205, 205, 205)), False, False, False, True)         '스타일 재정의
                     SetPreferHeight(sprUserList1, iRowNum, 20)
@@ -339,22 +337,22 @@ Partial Public Class frmMessenger
 
         End With
 
-        ds1.Dispose()
-        ds1 = Nothing
+        lTable.Dispose()
+        lTable = Nothing
 
     End Sub
 
     Private Sub userLoadFromBuseo(ByVal Symd As String)
 
         Dim sSql As String
-        Dim TmpDs As DataTable
+        Dim lTable As DataTable
         Dim iRow As Integer
 
         Dim TmpUserInfo As userRecord = Nothing
         Dim BuData As String = ""
-        Dim bmp1 As System.Drawing.Bitmap
-        Dim bmp2 As System.Drawing.Bitmap
-        Dim spi2 As FarPoint.Win.Spread.CellType.ImageCellType
+        Dim bmpOff As System.Drawing.Bitmap
+        Dim bmpOn As System.Drawing.Bitmap
+        Dim CellImage As FarPoint.Win.Spread.CellType.ImageCellType
 
         With sprUserList2.ActiveSheet           'member
             If .RowCount > 0 Then
@@ -363,20 +361,20 @@ Partial Public Class frmMessenger
             .RowCount = 0
         End With
 
-        spi2 = New FarPoint.Win.Spread.CellType.ImageCellType()
-        bmp1 = Nothing
-        bmp2 = Nothing
-        CheckImageCellAdd(spi2, bmp1, bmp2)
+        CellImage = New FarPoint.Win.Spread.CellType.ImageCellType()
+        bmpOff = Nothing
+        bmpOn = Nothing
+        CheckImageCellAdd(CellImage, bmpOff, bmpOn)
 
 
         sSql = " SELECT * FROM member "
         sSql += " WHERE user_jungji > '" & Symd & "' "
         sSql += " ORDER BY user_bu ASC, " & " user_id ASC "
 
-        TmpDs = My_SELECT(myCon, sSql, WSREC.DBDir)
+        lTable = My_SELECT(myCon, sSql, WSREC.DBDir)
 
-        If TmpDs.Rows.Count = 0 Then
-            TmpDs = Nothing
+        If lTable.Rows.Count = 0 Then
+            lTable = Nothing
             Exit Sub
         End If
 
@@ -388,7 +386,7 @@ Partial Public Class frmMessenger
 
             ' Rows come sorted by user_bu, so a department header row is inserted each time the
             ' code changes. Each user row follows its header.
-            For Each DR As DataRow In TmpDs.Rows
+            For Each DR As DataRow In lTable.Rows
                 ' Yields to the UI on each row so a long member list does not freeze the window.
                 Application.DoEvents()
 
@@ -402,12 +400,12 @@ Partial Public Class frmMessenger
                 ' department code is blank. Both sides are trimmed so padding does not split a
                 ' department.
                 If Trim(BuData) <> Trim(TmpUserInfo.Bu) Then
-                    Dim cchk As New FarPoint.Win.Spread.CellType.CheckBoxCellType
-                    cchk.Caption = buCodeNameSeek(TmpUserInfo.Bu)                        ''''부서 부서명 
-                    cchk.Picture.False = My.Resources.out_minuscol
-                    cchk.Picture.True = My.Resources.out_pluscol
+                    Dim buseoHeader As New FarPoint.Win.Spread.CellType.CheckBoxCellType
+                    buseoHeader.Caption = buCodeNameSeek(TmpUserInfo.Bu)                        ''''부서 부서명 
+                    buseoHeader.Picture.False = My.Resources.out_minuscol
+                    buseoHeader.Picture.True = My.Resources.out_pluscol
 
-                    .Cells(iRow, .Columns("부서").Index).CellType = cchk
+                    .Cells(iRow, .Columns("부서").Index).CellType = buseoHeader
                     .Cells(iRow, .Columns("부서").Index).Value = True
                     .Cells(iRow, .Columns("부서코드").Index).Text = Trim(TmpUserInfo.Bu)
 
@@ -454,12 +452,12 @@ Partial Public Class frmMessenger
                 If .Cells(iRow, .Columns("사용자ID").Index).Text <> "" And
                        .Cells(iRow, .Columns("사용자이름").Index).Text <> "" Then
 
-                    .Cells(iRow, .Columns("표시").Index).CellType = spi2
+                    .Cells(iRow, .Columns("표시").Index).CellType = CellImage
 
                     If iRow = .ActiveRowIndex Then
-                        .Cells(iRow, .Columns("표시").Index).Value = bmp2
+                        .Cells(iRow, .Columns("표시").Index).Value = bmpOn
                     Else
-                        .Cells(iRow, .Columns("표시").Index).Value = bmp1
+                        .Cells(iRow, .Columns("표시").Index).Value = bmpOff
                     End If
 
                 End If
@@ -474,7 +472,7 @@ Partial Public Class frmMessenger
 
         Me.sprUserList2.ResumeLayout()
 
-        TmpDs = Nothing
+        lTable = Nothing
 
     End Sub
 

@@ -7,8 +7,8 @@ Partial Public Class frmMessenger
     ''' </summary>
     Private Sub showOnMonitor()
         '화면에 나타내기
-        Dim _X As Integer = CInt((Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2)
-        Dim _Y As Integer = CInt((Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2)
-        Me.Location = New System.Drawing.Point(_X, _Y)
+        Dim x As Integer = CInt((Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2)
+        Dim y As Integer = CInt((Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2)
+        Me.Location = New System.Drawing.Point(x, y)
     End Sub
 End Class
