@@ -11,16 +11,16 @@ Partial Public Class frmMessenger
     ''' The resource images are copied into new bitmaps, so the returned bitmaps outlive the
     ''' temporary copies disposed by Using. They come back through the ByRef arguments.
     ''' </summary>
-    Private Sub CheckImageCellAdd(ByRef ImageCell As ImageCellType, ByRef bmp As Bitmap, ByRef bmp2 As Bitmap)
+    Private Sub CheckImageCellAdd(ByRef ImageCell As ImageCellType, ByRef bmpOff As Bitmap, ByRef bmpOn As Bitmap)
 
         ImageCell.Style = FarPoint.Win.RenderStyle.Normal
 
-        Using bmp5 As Bitmap = New Bitmap(My.Resources.ar_Off)
-            bmp = New Bitmap(bmp5)
+        Using offImage As Bitmap = New Bitmap(My.Resources.ar_Off)
+            bmpOff = New Bitmap(offImage)
         End Using
 
-        Using bmp6 As Bitmap = New Bitmap(My.Resources.ar_On_re)
-            bmp2 = New Bitmap(bmp6)
+        Using onImage As Bitmap = New Bitmap(My.Resources.ar_On_re)
+            bmpOn = New Bitmap(onImage)
         End Using
     End Sub
 
@@ -52,7 +52,7 @@ Partial Public Class frmMessenger
 
         Dim SearchName As String
         Dim QueryStr As String
-        Dim ComputerR() As String
+        Dim SebuCodes() As String
         Dim CellImage As New ImageCellType
         Dim bmpOff As Bitmap = Nothing
         Dim bmpOn As Bitmap = Nothing
@@ -115,10 +115,10 @@ Partial Public Class frmMessenger
                     ' later sub-units empty.
                     ComBuseo = If(Strings.Left(Trim(row("computer_bigo") & ""), 2) = "99", "", Strings.Left(Trim(row("computer_bigo") & ""), 2))
 
-                    ReDim Preserve ComputerR(2)
-                    ComputerR(0) = Trim(Mid(Trim(row("computer_bigo") & ""), 3, 2))
-                    ComputerR(1) = Trim(Mid(Trim(row("computer_bigo") & ""), 5, 2))
-                    ComputerR(2) = Trim(Mid(Trim(row("computer_bigo") & ""), 7, 2))
+                    ReDim Preserve SebuCodes(2)
+                    SebuCodes(0) = Trim(Mid(Trim(row("computer_bigo") & ""), 3, 2))
+                    SebuCodes(1) = Trim(Mid(Trim(row("computer_bigo") & ""), 5, 2))
+                    SebuCodes(2) = Trim(Mid(Trim(row("computer_bigo") & ""), 7, 2))
 
                     .Cells(i, 2).Value = RowComName
                     .Cells(i, 3).Value = ComUname
@@ -129,18 +129,18 @@ Partial Public Class frmMessenger
 
                     Select Case Trim(ComBuseo)
                         Case "06"
-                            .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " ( " & JinchalMyungSeek(ComputerR(0)) & ") "
+                            .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " ( " & JinchalMyungSeek(SebuCodes(0)) & ") "
                         Case "11"
                             ' Each later check overwrites the earlier one, so the cell shows every
                             ' sub-unit up to the last non-empty one.
-                            If Trim(ComputerR(0)) <> "" Then
-                                .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " (" & bsBaseNameSeek("1", Trim(ComputerR(0))) & ") "
+                            If Trim(SebuCodes(0)) <> "" Then
+                                .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " (" & bsBaseNameSeek("1", Trim(SebuCodes(0))) & ") "
                             End If
-                            If Trim(ComputerR(1)) <> "" Then
-                                .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " ( " & bsBaseNameSeek("1", Trim(ComputerR(0))) & " , " & bsBaseNameSeek("1", Trim(ComputerR(1))) & ") "
+                            If Trim(SebuCodes(1)) <> "" Then
+                                .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " ( " & bsBaseNameSeek("1", Trim(SebuCodes(0))) & " , " & bsBaseNameSeek("1", Trim(SebuCodes(1))) & ") "
                             End If
-                            If Trim(ComputerR(2)) <> "" Then
-                                .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " ( " & bsBaseNameSeek("1", Trim(ComputerR(0))) & " , " & bsBaseNameSeek("1", Trim(ComputerR(1))) & " , " & bsBaseNameSeek("1", Trim(ComputerR(2))) & ") "
+                            If Trim(SebuCodes(2)) <> "" Then
+                                .Cells(i, 4).Value = BuseoSeek(ComBuseo) & " ( " & bsBaseNameSeek("1", Trim(SebuCodes(0))) & " , " & bsBaseNameSeek("1", Trim(SebuCodes(1))) & " , " & bsBaseNameSeek("1", Trim(SebuCodes(2))) & ") "
                             End If
                     End Select
 
@@ -171,7 +171,7 @@ Partial Public Class frmMessenger
 
     Private Sub ComputerListLoadBuseo()
 
-        Dim ComputerR() As String
+        Dim SebuCodes() As String
         Dim ts As DataTable
         Dim QueryStr As String
 
@@ -218,10 +218,10 @@ Partial Public Class frmMessenger
 
                 ComBuseo = Strings.Left(Trim(row("computer_bigo") & ""), 2)
 
-                ReDim Preserve ComputerR(2)
-                ComputerR(0) = Trim(Mid(Trim(row("computer_bigo") & ""), 3, 2))
-                ComputerR(1) = Trim(Mid(Trim(row("computer_bigo") & ""), 5, 2))
-                ComputerR(2) = Trim(Mid(Trim(row("computer_bigo") & ""), 7, 2))
+                ReDim Preserve SebuCodes(2)
+                SebuCodes(0) = Trim(Mid(Trim(row("computer_bigo") & ""), 3, 2))
+                SebuCodes(1) = Trim(Mid(Trim(row("computer_bigo") & ""), 5, 2))
+                SebuCodes(2) = Trim(Mid(Trim(row("computer_bigo") & ""), 7, 2))
 
                 ' RowCount is grown row by row because each department header adds a row beyond
                 ' ts.Rows.Count.
@@ -230,11 +230,11 @@ Partial Public Class frmMessenger
                 ' BuseoCode starts as "", so the first non-empty department always gets a header.
                 ' Rows with an empty code sorted before it get none.
                 If Trim(BuseoCode) <> Trim(ComBuseo) Then
-                    Dim _buseoHeader As New CheckBoxCellType
-                    _buseoHeader.Caption = buCodeNameSeek(ComBuseo)
-                    _buseoHeader.Picture.False = My.Resources.out_minuscol
-                    _buseoHeader.Picture.True = My.Resources.out_pluscol
-                    .Cells(i, 2).CellType = _buseoHeader
+                    Dim buseoHeader As New CheckBoxCellType
+                    buseoHeader.Caption = buCodeNameSeek(ComBuseo)
+                    buseoHeader.Picture.False = My.Resources.out_minuscol
+                    buseoHeader.Picture.True = My.Resources.out_pluscol
+                    .Cells(i, 2).CellType = buseoHeader
                     ' Headers start True (plus picture), and member rows start hidden below, so
                     ' every department opens collapsed.
                     .Cells(i, 2).Value = True
@@ -255,16 +255,16 @@ Partial Public Class frmMessenger
                 .Cells(i, 7).Value = ComBuseo
                 Select Case Trim(ComBuseo)
                     Case "06"
-                        .Cells(i, 5).Value = JinchalMyungSeek(ComputerR(0))
+                        .Cells(i, 5).Value = JinchalMyungSeek(SebuCodes(0))
                     Case "11"
-                        If Trim(ComputerR(0)) <> "" Then
-                            .Cells(i, 5).Value = bsBaseNameSeek("1", Trim(ComputerR(0)))
+                        If Trim(SebuCodes(0)) <> "" Then
+                            .Cells(i, 5).Value = bsBaseNameSeek("1", Trim(SebuCodes(0)))
                         End If
-                        If Trim(ComputerR(1)) <> "" Then
-                            .Cells(i, 5).Value = bsBaseNameSeek("1", Trim(ComputerR(0))) & " & " & bsBaseNameSeek("1", Trim(ComputerR(1)))
+                        If Trim(SebuCodes(1)) <> "" Then
+                            .Cells(i, 5).Value = bsBaseNameSeek("1", Trim(SebuCodes(0))) & " & " & bsBaseNameSeek("1", Trim(SebuCodes(1)))
                         End If
-                        If Trim(ComputerR(2)) <> "" Then
-                            .Cells(i, 5).Value = bsBaseNameSeek("1", Trim(ComputerR(0))) & " & " & bsBaseNameSeek("1", Trim(ComputerR(1))) & " & " & bsBaseNameSeek("1", Trim(ComputerR(2)))
+                        If Trim(SebuCodes(2)) <> "" Then
+                            .Cells(i, 5).Value = bsBaseNameSeek("1", Trim(SebuCodes(0))) & " & " & bsBaseNameSeek("1", Trim(SebuCodes(1))) & " & " & bsBaseNameSeek("1", Trim(SebuCodes(2)))
                         End If
                 End Select
 
@@ -298,30 +298,30 @@ Partial Public Class frmMessenger
     Private Sub SprComBuseo_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles SprComBuseo.ButtonClicked
         ' Header clicks arrive with a negative row and are ignored.
         If e.Row < 0 Then Exit Sub
-        Dim m_sheetView = SprComBuseo.Sheets(0)
-        If e.Column = m_sheetView.Columns("부서").Index Then
+        Dim mySheet = SprComBuseo.Sheets(0)
+        If e.Column = mySheet.Columns("부서").Index Then
             '버튼 클릭 이벤트에서 Value값은 이전 상태를 유지하므로 True(접힘)이면 펼친다
-            Dim tempBChecked As Boolean = False
-            If m_sheetView.Cells(e.Row, e.Column).Value = True Then tempBChecked = True
-            Dim strDeptCode = Trim(m_sheetView.Cells(e.Row, m_sheetView.Columns("부서코드").Index).Text)
+            Dim WasChecked As Boolean = False
+            If mySheet.Cells(e.Row, e.Column).Value = True Then WasChecked = True
+            Dim strDeptCode = Trim(mySheet.Cells(e.Row, mySheet.Columns("부서코드").Index).Text)
             If Trim(strDeptCode) = "" Then Exit Sub
-            Call modChat.subItemChecked(SprComBuseo, SprComBuseo.ActiveSheetIndex, e.Row, strDeptCode, tempBChecked)
-        ElseIf e.Column = m_sheetView.Columns("Check").Index Then
+            Call modChat.subItemChecked(SprComBuseo, SprComBuseo.ActiveSheetIndex, e.Row, strDeptCode, WasChecked)
+        ElseIf e.Column = mySheet.Columns("Check").Index Then
             ' 부서 머리행의 체크: 다음 머리행까지 소속 컴퓨터의 체크를 뒤집는다.
-            If TypeOf (m_sheetView.Cells(e.Row, 2).CellType) Is CheckBoxCellType Then
-                For r = e.Row + 1 To m_sheetView.RowCount - 1
-                    If Not (m_sheetView.Cells(r, 2).CellType Is Nothing) Then
+            If TypeOf (mySheet.Cells(e.Row, 2).CellType) Is CheckBoxCellType Then
+                For r = e.Row + 1 To mySheet.RowCount - 1
+                    If Not (mySheet.Cells(r, 2).CellType Is Nothing) Then
                         Exit For
                     End If
-                    If m_sheetView.Cells(r, 1).Value = True Then
-                        m_sheetView.Cells(r, 1).Value = False
+                    If mySheet.Cells(r, 1).Value = True Then
+                        mySheet.Cells(r, 1).Value = False
                     Else
-                        m_sheetView.Cells(r, 1).Value = True
+                        mySheet.Cells(r, 1).Value = True
                     End If
                 Next
             End If
         End If
-        m_sheetView = Nothing
+        mySheet = Nothing
     End Sub
 
     Private Sub sprUserList2_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprUserList1.ButtonClicked, sprUserList2.ButtonClicked
@@ -418,8 +418,8 @@ Partial Public Class frmMessenger
         Dim bmpLogin As Bitmap = Nothing
 
         With Spr.Sheets(0)
-            Using bmp9 As Bitmap = New Bitmap(My.Resources.LogOn32)
-                bmpLogin = New Bitmap(bmp9)
+            Using loginImage As Bitmap = New Bitmap(My.Resources.LogOn32)
+                bmpLogin = New Bitmap(loginImage)
             End Using
             .Cells(Row, Col).Value = bmpLogin
             .Cells(Row, Col).CellType = CellImage
@@ -449,11 +449,11 @@ Partial Public Class frmMessenger
         ComR.Sebu2 = Trim(Mid(Trim(ts.Rows(0)("computer_bigo") & ""), 5, 2))
         ComR.Sebu3 = Trim(Mid(Trim(ts.Rows(0)("computer_bigo") & ""), 7, 2))
 
-        Dim ComLogin As String = ts.Rows(0)("computer_etc3") & ""
+        Dim etc3Flag As String = ts.Rows(0)("computer_etc3") & ""
 
         ' An empty or "0" flag is set to '1', which makes this computer eligible to show as online
         ' to others.
-        If ComLogin = "" Or ComLogin = "0" Then
+        If etc3Flag = "" Or etc3Flag = "0" Then
             QueryStr = " UPDATE computer SET computer_etc3 = '1' WHERE computer_name = '" & MySqlHelper.EscapeString(ComName & "") & "' "
             My_EXECUTE(myCon, QueryStr, WSREC.DBDir)
         End If
@@ -488,8 +488,9 @@ Partial Public Class frmMessenger
         ' A closed connection skips the heartbeat, and reconnecting is left to ConnectionCheck.
         If myCon.State = ConnectionState.Closed Then Exit Sub
 
-        ' The record is read again only when the stored name differs from this machine, such as on
-        ' the first tick. This also sets this computer's computer_etc3 flag.
+        ' The record is read again only when the stored name differs from this machine, such as
+        ' when no computer row was found at load. This also sets this computer's computer_etc3
+        ' flag.
         If My.Computer.Name <> LocalComputerRecord.Name Then
             Call MyComputerRecordRead(My.Computer.Name, LocalComputerRecord)
         End If
@@ -532,8 +533,7 @@ Partial Public Class frmMessenger
     Private Shared Function Delay(ByVal MS As Integer) As DateTime
 
         Dim dTime As System.DateTime = DateTime.Now
-        Dim dif As TimeSpan = New TimeSpan(0, 0, 0, 0, MS)
-        Dim eTime As System.DateTime = dTime.Add(dif)
+        Dim eTime As System.DateTime = dTime.Add(New TimeSpan(0, 0, 0, 0, MS))
 
         ' This waits at least MS milliseconds. DoEvents keeps the window responsive, so other
         ' events and timer ticks can run during the wait.
