@@ -62,7 +62,7 @@ Partial Public Class frmMessenger
     End Function
 
 
-    Private Sub frmMessengerTest4_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmMessenger_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         'Timer Disposed
         TimerMessenger.Dispose()
         TimerOnline.Dispose()
@@ -94,18 +94,18 @@ Partial Public Class frmMessenger
 
     Private Sub SelectCellImage(Spr As FpSpread, FocusOnOff As Boolean)
 
-        Dim Sheet_1 As SheetView = Spr.Sheets(0)
+        Dim sheet As SheetView = Spr.Sheets(0)
         Dim MyImageCellType As New FarPoint.Win.Spread.CellType.ImageCellType With {.Style = FarPoint.Win.RenderStyle.Normal}
-        Dim imgchkbox As Image = IIf(FocusOnOff, My.Resources.ar_On_re, My.Resources.ar_Off)
-        Dim objChk2 As Bitmap
-        Using preBmp As New Bitmap(imgchkbox)
-            objChk2 = New Bitmap(preBmp)
+        Dim arrowImage As Image = IIf(FocusOnOff, My.Resources.ar_On_re, My.Resources.ar_Off)
+        Dim arrowBitmap As Bitmap
+        Using preBmp As New Bitmap(arrowImage)
+            arrowBitmap = New Bitmap(preBmp)
         End Using
 
-        With Sheet_1
+        With sheet
             If .Cells(.ActiveRowIndex, .Columns("표시").Index).Value Is Nothing = False Then
                 .Cells(.ActiveRowIndex, .Columns("표시").Index).CellType = MyImageCellType
-                .Cells(.ActiveRowIndex, .Columns("표시").Index).Value = objChk2
+                .Cells(.ActiveRowIndex, .Columns("표시").Index).Value = arrowBitmap
             End If
         End With
 
@@ -144,7 +144,7 @@ Partial Public Class frmMessenger
 
     End Sub
 
-    Private Sub sprUserList1_CellClick_1(sender As Object, e As CellClickEventArgs) Handles sprUserList1.CellClick
+    Private Sub sprUserList1_CellClick(sender As Object, e As CellClickEventArgs) Handles sprUserList1.CellClick
         If e.ColumnHeader Then
             If e.Button = MouseButtons.Left Then
                 SprSort(sprUserList1, e)
@@ -219,12 +219,12 @@ Partial Public Class frmMessenger
             Dim frmchat As New frmChatting
             Dim InviteID() As String = New String(0) {}
 
-            Dim Lst As Integer = If(Spr.Name = SprComList.Name, 2, 3)
+            Dim nameCol As Integer = If(Spr.Name = SprComList.Name, 2, 3)
             For I = 0 To .RowCount - 1
-                If .Cells(I, 1).Value = True And .Cells(I, Lst).Value <> "" Then
+                If .Cells(I, 1).Value = True And .Cells(I, nameCol).Value <> "" Then
                     CheckedCount += 1
                     ReDim Preserve InviteID(CheckedCount - 1)
-                    InviteID(CheckedCount - 1) = .Cells(I, Lst).Value
+                    InviteID(CheckedCount - 1) = .Cells(I, nameCol).Value
                 End If
 
             Next
@@ -235,24 +235,24 @@ Partial Public Class frmMessenger
                     Return
                 Else
                     CheckedCount += 1
-                    InviteID(0) = .Cells(.ActiveRowIndex, Lst).Value
+                    InviteID(0) = .Cells(.ActiveRowIndex, nameCol).Value
                 End If
             End If
 
-            Dim tmpID As ComputerRecord : Dim Auto As Integer
+            Dim OtherCom As ComputerRecord : Dim Auto As Integer
             If CheckedCount = 1 Then
                 With frmchat
-                    tmpID = New ComputerRecord
+                    OtherCom = New ComputerRecord
                     .GroupChatting = False
-                    tmpID.Name = InviteID(0)
-                    If ChatExistchk(LocalComputerRecord.Name, tmpID.Name, Auto, True) Then .ChlAuto = Auto
+                    OtherCom.Name = InviteID(0)
+                    If ChatExistchk(LocalComputerRecord.Name, OtherCom.Name, Auto, True) Then .ChlAuto = Auto
 
                     If Not (FormFind(frmchat.ChlAuto & "&" & False, "frmChatting", True)) Then
                         .ActiveControl = .TxtChat
                         .GroupChatting = False
                         .ComChatGubun = True
                         .LocalComputerRecord = LocalComputerRecord
-                        .OtherComputerRecord = tmpID
+                        .OtherComputerRecord = OtherCom
                         .Show()
                     End If
 
@@ -403,12 +403,12 @@ Partial Public Class frmMessenger
                 Dim GroupGubun As Boolean = .Cells(.ActiveRowIndex, .Columns("Groupchat").Index).Value
                 Dim UserID As String = If(Spr.Name = SprChatlist.Name, CurrentUserRecord.ID, LocalComputerRecord.Name)
                 Dim Gubun As String = If(Spr.Name = SprComChatlist.Name, "1", "0")
-                Dim Gruop As String = If(GroupGubun, "1", "0")
+                Dim GroupCode As String = If(GroupGubun, "1", "0")
 
                 Dim SQL As String = " UPDATE chatuserinfo SET chu_unread = '0' WHERE chu_userid = '" & SqlText(UserID) & "' AND chu_chlauto = " & Auto & " "
-                SQL &= vbLf & " AND chu_gubun = '" & Gubun & "' AND chu_groupgubun = '" & Gruop & "' AND chu_dc = '0'; "
+                SQL &= vbLf & " AND chu_gubun = '" & Gubun & "' AND chu_groupgubun = '" & GroupCode & "' AND chu_dc = '0'; "
                 SQL &= vbLf & " UPDATE chatread SET chr_userread = '1' WHERE chr_userid = '" & SqlText(UserID) & "' AND chr_chlauto = " & Auto & " "
-                SQL &= vbLf & " AND chr_gubun = '" & Gubun & "' AND chr_groupgubun = '" & Gruop & "' AND chr_dc = '0' "
+                SQL &= vbLf & " AND chr_gubun = '" & Gubun & "' AND chr_groupgubun = '" & GroupCode & "' AND chr_dc = '0' "
 
                 My_EXECUTE(myCon, SQL, WSREC.DBDir)
 
