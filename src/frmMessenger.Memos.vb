@@ -64,12 +64,12 @@ Partial Public Class frmMessenger
         Dim lSql As String
         Dim lTable As DataTable
 
-        Dim iCompleximageCelltype As New FarPoint.Win.Spread.CellType.ImageCellType
+        Dim CellImage As New FarPoint.Win.Spread.CellType.ImageCellType
 
-        Dim iFarposImageList As Bitmap = Nothing
-        Dim iSelectImageList As Bitmap = Nothing
+        Dim bmpOff As Bitmap = Nothing
+        Dim bmpOn As Bitmap = Nothing
 
-        CheckImageCellAdd(iCompleximageCelltype, iFarposImageList, iSelectImageList)
+        CheckImageCellAdd(CellImage, bmpOff, bmpOn)
 
         lSql = " SELECT * FROM board WHERE "
         ' Shared notices are bd_gubun '0' with bd_bu '00', whatever Buseo holds. Department
@@ -123,13 +123,13 @@ Partial Public Class frmMessenger
                 .Cells(lRowsNo, .Columns("작성내용").Index).Value = lBdContent
                 .Cells(lRowsNo, .Columns("작성일자").Index).Value = lBdYmd
 
-                .Cells(lRowsNo, .Columns("표시").Index).CellType = iCompleximageCelltype
+                .Cells(lRowsNo, .Columns("표시").Index).CellType = CellImage
                 ' The active row gets the selected image. LeaveCell and SelectionChanged swap it
                 ' as the selection moves.
                 If lRowsNo = .ActiveRowIndex Then
-                    .Cells(lRowsNo, .Columns("표시").Index).Value = iSelectImageList
+                    .Cells(lRowsNo, .Columns("표시").Index).Value = bmpOn
                 Else
-                    .Cells(lRowsNo, .Columns("표시").Index).Value = iFarposImageList
+                    .Cells(lRowsNo, .Columns("표시").Index).Value = bmpOff
                 End If
 
                 .Cells(lRowsNo, .Columns("ID").Index).Value = lBdUserId
@@ -159,9 +159,8 @@ Partial Public Class frmMessenger
         SprComList.LeaveCell,
         SprComBuseo.LeaveCell
 
-        Dim lSpread As FarPoint.Win.Spread.FpSpread = DirectCast(sender, FarPoint.Win.Spread.FpSpread)
         ' The old cell's image is reset on leave, and the new one is set on SelectionChanged.
-        SelectCellImage(lSpread, False)
+        SelectCellImage(DirectCast(sender, FarPoint.Win.Spread.FpSpread), False)
 
     End Sub
 
@@ -173,8 +172,7 @@ Partial Public Class frmMessenger
         SprComList.SelectionChanged,
         SprComBuseo.SelectionChanged
 
-        Dim lSpread As FarPoint.Win.Spread.FpSpread = DirectCast(sender, FarPoint.Win.Spread.FpSpread)
-        SelectCellImage(lSpread, True)
+        SelectCellImage(DirectCast(sender, FarPoint.Win.Spread.FpSpread), True)
 
     End Sub
 
@@ -183,7 +181,7 @@ Partial Public Class frmMessenger
         Dim lSql As String
         Dim lTable As DataTable
 
-        Dim f As Boolean = False
+        Dim lResult As Boolean = False
 
         lSql = " SELECT computer_bigo FROM computer WHERE computer_name = '" & MySqlHelper.EscapeString(UserId & "") & "' "
 
@@ -213,7 +211,7 @@ Partial Public Class frmMessenger
             BuseoMyung = lTable2.Rows(0)("kt_myung")
         End If
 
-        f = True
+        lResult = True
 
         lTable.Dispose()
         lTable = Nothing
@@ -221,7 +219,7 @@ Partial Public Class frmMessenger
         lTable2.Dispose()
         lTable2 = Nothing
 
-        Return f
+        Return lResult
 
     End Function
 
@@ -253,14 +251,8 @@ Partial Public Class frmMessenger
 
     Private Sub MemoDelete(ByVal GongTongGubun As Boolean, ByVal Auto As Integer)
 
-        Dim lResult As DialogResult
-
         ' Only Cancel aborts. Any other result goes on to delete.
-        lResult = Msg("게시한 메모글을 삭제하시겠습니까?", MessageBoxButtons.OKCancel, 1, "")
-
-        If lResult = DialogResult.Cancel Then
-            Exit Sub
-        End If
+        If Msg("게시한 메모글을 삭제하시겠습니까?", MessageBoxButtons.OKCancel, 1, "") = DialogResult.Cancel Then Exit Sub
 
         Dim lSql As String
         Dim lBdBuseo As String = LblBuseoMyung.Tag
@@ -290,26 +282,25 @@ Partial Public Class frmMessenger
 
         Select Case lButton.Name
             Case btnGongtongWrite.Name
-                ' Assigning 1 or 0 to a Boolean gives True for shared and False for department.
-                lGongtongGubun = 1
+                lGongtongGubun = True
             Case btnBuseoWrite.Name
-                lGongtongGubun = 0
+                lGongtongGubun = False
         End Select
 
-        Dim tForm As New frmMemoWrite
-        tForm.MemoWrite = True
-        tForm.ActiveControl = tForm.RtbMemo
-        tForm.GongtongGubun = lGongtongGubun
+        Dim lMemoWrite As New frmMemoWrite
+        lMemoWrite.MemoWrite = True
+        lMemoWrite.ActiveControl = lMemoWrite.RtbMemo
+        lMemoWrite.GongtongGubun = lGongtongGubun
         ' Shared notices are always written with department "00".
-        tForm.BdBu = IIf(lGongtongGubun, "00", lBdBuseo)
-        tForm.lComR = LocalComputerRecord
-        tForm.AuthUser = True
-        tForm.ShowDialog()
+        lMemoWrite.BdBu = IIf(lGongtongGubun, "00", lBdBuseo)
+        lMemoWrite.lComR = LocalComputerRecord
+        lMemoWrite.AuthUser = True
+        lMemoWrite.ShowDialog()
 
         ' The grid reloads only when the dialog reports a change.
-        If tForm.MemoModificate Then
+        If lMemoWrite.MemoModificate Then
             MemoLoad(IIf(lGongtongGubun, SprGongtongMemo, SprBuseoMemo), lGongtongGubun, IIf(lGongtongGubun, "0", lBdBuseo))
-            MemoAlrimRegi(LocalComputerRecord.Name, lGongtongGubun, tForm.BdAuto)
+            MemoAlrimRegi(LocalComputerRecord.Name, lGongtongGubun, lMemoWrite.BdAuto)
         End If
     End Sub
 
@@ -325,7 +316,6 @@ Partial Public Class frmMessenger
             Dim iBdAuto As Integer = .Cells(e.Row, .Columns("Auto").Index).Value
             Dim iBdBu As String = .Cells(e.Row, .Columns("Bu").Index).Value
             Dim iBdUserId As String = .Cells(e.Row, .Columns("ID").Index).Value
-            Dim lBdAuto As Integer = .Cells(e.Row, .Columns("Auto").Index).Value
 
             Dim lAuth As Boolean
             ' The author is matched on the computer name when logged in by computer, otherwise on
@@ -341,7 +331,7 @@ Partial Public Class frmMessenger
             lBu = If(iBdBu = "00", True, False)
 
             ' If an editor for this notice is already open, no second one is opened.
-            If modChat.FormFind(lBdAuto, "frmMemoWrite", True) Then
+            If modChat.FormFind(iBdAuto, "frmMemoWrite", True) Then
                 Exit Sub
             End If
 
@@ -454,12 +444,11 @@ Partial Public Class frmMessenger
         Else
 
             Dim lBdBuseoCode As String = ""
-            Dim lUserId As String = lUsrRID
             Dim lBuseoName As String = ""
 
             ' A failed lookup leaves the code empty, so the join below matches only computers
-            ' whose computer_bigo starts with an empty prefix.
-            BuseoChk(lUserId, lBdBuseoCode, lBuseoName)
+            ' whose computer_bigo is empty.
+            BuseoChk(lUsrRID, lBdBuseoCode, lBuseoName)
 
             lSql = " SELECT * FROM baselist AS B INNER JOIN computer AS C ON "
             lSql = lSql & vbLf & " B.bl_code = C.computer_name AND (SELECT LEFT(C.computer_bigo, 2) = '" & MySqlHelper.EscapeString(lBdBuseoCode & "") & "') AND B.bl_gubun = 'CLICKTALK' AND B.bl_etc5 = 'Y' "
@@ -610,9 +599,7 @@ Partial Public Class frmMessenger
 
 
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles BtnExit.Click
-        Dim result As DialogResult = Msg("클릭톡을 종료하시겠습니까?", MessageBoxButtons.OKCancel, 1, "")
-
-        If result = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        If Msg("클릭톡을 종료하시겠습니까?", MessageBoxButtons.OKCancel, 1, "") = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         Shutdown()
     End Sub
