@@ -65,8 +65,9 @@ Partial Public Class frmMessenger
     Friend ComLogin As Boolean
     Public LogAuto As Double
     ''' <summary>
-    ''' CurrentUserRecord and LocalComputerRecord get no value in this part. Anything that reads
-    ''' them before sign-in sees only their default value.
+    ''' CurrentUserRecord is never assigned in this form, so it keeps its default value.
+    ''' LocalComputerRecord is filled in Load from this computer's row in the computer table, and
+    ''' stays empty when there is no such row.
     ''' </summary>
     Public CurrentUserRecord As userRecord
     ''' <summary>
