@@ -17,12 +17,11 @@ Public Class AlertChat
 
     End Sub
 
-    Private Sub AlertCustom_Click(sender As Object, e As EventArgs) Handles LblText.Click, PicAlrim.Click, Panel1.Click, Panel2.Click
+    Private Sub AlertChat_Click(sender As Object, e As EventArgs) Handles LblText.Click, PicAlrim.Click, Panel1.Click, Panel2.Click
         Dim sOtherid As String
-        Dim lsTemp As String
-        Dim liSql As String
-        Dim liPop As DataTable
-        Dim lsPop As String
+        Dim lsChatName As String
+        Dim lsSql As String
+        Dim lPop As DataTable
         Dim liChlAuto As Integer
         Dim lbGroupChatting As Boolean
         Dim lbComChatGubun As Boolean
@@ -35,35 +34,33 @@ Public Class AlertChat
 
             Dim ChatWindow As frmChatting = New frmChatting
             ' 유저 / 거래처 대화명 채움
-            lsPop = Tag
+            lsChatName = ChatlistNameFind(Tag, liChlAuto, lbGroupChatting, sOtherid, lbComChatGubun)
 
-            lsTemp = ChatlistNameFind(lsPop, liChlAuto, lbGroupChatting, sOtherid, lbComChatGubun)
-
-            liSql = " SELECT * FROM chatuserinfo WHERE chu_userid = '" & SqlText(MessengerForm.LocalComputerRecord.Name) & "' AND chu_chlauto = '" & liChlAuto & "'"
-            liSql = liSql & " AND chu_groupgubun = '" & (If(lbGroupChatting = True, "1", "0")) & "' AND chu_gubun = '" & (If(lbComChatGubun = True, "1", "0")) & "' AND chu_dc = '0' "
-            liPop = My_SELECT(myCon, liSql, WSREC.DBDir)
+            lsSql = " SELECT * FROM chatuserinfo WHERE chu_userid = '" & SqlText(MessengerForm.LocalComputerRecord.Name) & "' AND chu_chlauto = '" & liChlAuto & "'"
+            lsSql = lsSql & " AND chu_groupgubun = '" & (If(lbGroupChatting = True, "1", "0")) & "' AND chu_gubun = '" & (If(lbComChatGubun = True, "1", "0")) & "' AND chu_dc = '0' "
+            lPop = My_SELECT(myCon, lsSql, WSREC.DBDir)
             ' With no active chatuserinfo row for this user and channel, the balloon is hidden
             ' and released, and no window opens.
-            If liPop.Rows.Count = 0 Then
+            If lPop.Rows.Count = 0 Then
                 HideBalloon()
-                liPop.Dispose()
-                liPop = Nothing
+                lPop.Dispose()
+                lPop = Nothing
                 Me.Dispose()
                 Exit Sub
             End If
 
-            If lsTemp <> "" Then
+            If lsChatName <> "" Then
                 With ChatWindow
                     If lbComChatGubun = False Then
                         lUsrR.ID = sOtherid
-                        lUsrR.Name = lsTemp
+                        lUsrR.Name = lsChatName
                     Else
                         lComR.Name = sOtherid
                     End If
                     .ChlAuto = liChlAuto
                     .GroupChatting = lbGroupChatting
 
-                    .lblUsernames = lsTemp
+                    .lblUsernames = lsChatName
                     .ComChatGubun = lbComChatGubun
 
                     .LocalUserRecord = MessengerForm.CurrentUserRecord
@@ -81,8 +78,8 @@ Public Class AlertChat
             ' TabPage6 for computer chats.
             MessengerForm.TabControlClass1.SelectedTab = If(lbComChatGubun = False, MessengerForm.TabPage2, MessengerForm.TabPage6)
 
-            liPop.Dispose()
-            liPop = Nothing
+            lPop.Dispose()
+            lPop = Nothing
         End If
 
         Me.Dispose()
@@ -92,8 +89,8 @@ Public Class AlertChat
         Dim OSet, ISet As DataTable
         Dim OSql, ISql As String
 
-        ' Tag holds "channel&groupflag". For "42&1", P is 2, Left gives "42" and Mid(Tag, 4) gives
-        ' "1", because Mid is 1-based and P + 2 skips the ampersand.
+        ' Tag holds "channel&groupflag". For "42&False", P is 2, Left gives "42" and Mid(Tag, 4) gives
+        ' "False", because Mid is 1-based and P + 2 skips the ampersand.
         Dim P As Integer = Tag.IndexOf("&")
         Dim iChlauto As Integer = Strings.Left(Tag, P)
         Dim sGroupGubun As String = Mid(Tag, P + 2)
@@ -103,7 +100,7 @@ Public Class AlertChat
 
         MyUserName = MessengerForm.LocalComputerRecord.Name
         Chlauto = iChlauto
-        ' VB converts the flag string to Boolean, so "1" becomes True and "0" becomes False. The
+        ' VB converts the flag string to Boolean, so "True" becomes True and "False" becomes False. The
         ' comparison with False below relies on the same conversion.
         GroupChatting = sGroupGubun
 
@@ -206,7 +203,7 @@ Public Class AlertChat
     ''' <summary>
     ''' The close button only hides the balloon and does not dispose it.
     ''' </summary>
-    Private Sub AlertCustom_CloseButtonClick(sender As Object, e As EventArgs) Handles MyBase.CloseButtonClick
+    Private Sub AlertChat_CloseButtonClick(sender As Object, e As EventArgs) Handles MyBase.CloseButtonClick
         Me.HideBalloon()
     End Sub
 

@@ -3,7 +3,7 @@ Imports pelnodexModCommon.clsCommon
 Imports renmeNo.ClickTalkVar
 Public Class frmLogin
 
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmLogin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim fm As New frmMessenger
 
         fm.ComLogin = True
