@@ -2,8 +2,8 @@ Imports pelnodexModCommon
 
 Public Class ChatListData
 
-    Shared Function GetModel(Optional fromQuery As String = "*", Optional whereQuery As String = Nothing) As ChatListModel
-        Dim listResult = GetList(fromQuery, whereQuery)
+    Shared Function GetModel(Optional selectColumns As String = "*", Optional whereQuery As String = Nothing) As ChatListModel
+        Dim listResult = GetList(selectColumns, whereQuery)
         If listResult.Count > 0 Then
             Return listResult(0)
         Else
@@ -13,12 +13,12 @@ Public Class ChatListData
         End If
     End Function
 
-    Shared Function GetList(Optional fromQuery As String = "*", Optional whereQuery As String = Nothing) As List(Of ChatListModel)
+    Shared Function GetList(Optional selectColumns As String = "*", Optional whereQuery As String = Nothing) As List(Of ChatListModel)
         Dim result As New List(Of ChatListModel)
 
         ' "1 = 1" lets whereQuery be appended as is, so it must start with a connector such as
         ' AND.
-        Dim nQuery As String = String.Format(vbCrLf & "    SELECT {0} FROM chatlist" & vbCrLf & "WHERE 1 = 1 ", fromQuery)
+        Dim nQuery As String = String.Format(vbCrLf & "    SELECT {0} FROM chatlist" & vbCrLf & "WHERE 1 = 1 ", selectColumns)
 
         ' Nothing equals an empty string here, so "" also adds no condition.
         If whereQuery <> Nothing Then
