@@ -7,16 +7,16 @@ Imports pelnodexModComSpread.modComSpread
 Public Class frmChatSo
     Private FormLoadChk As Boolean = False
     Friend lComR As ComputerRecord
-    Friend TabBool As Boolean
+    Friend RegisterMode As Boolean
     Friend SoText As String
 
     Private Sub frmChatSo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpreadSetCursor(Me)
         ChatSoRead()
 
-        ' Without TabBool only the browse tab is offered, and the show-all checkbox is visible
+        ' Without RegisterMode only the browse tab is offered, and the show-all checkbox is visible
         ' from the start.
-        If TabBool = False Then
+        If RegisterMode = False Then
             TabReg.Visible = False
             ChkAll.Visible = True
         Else
@@ -95,7 +95,7 @@ Public Class frmChatSo
             So = SqlStr(So, 0)
         End If
 
-        Dim InsertSql As String = ""
+        Dim SaveSql As String = ""
 
         If Code = "" Then
             Msg("약속코드를 입력하세요.", MessageBoxButtons.OK, 1, "")
@@ -118,16 +118,16 @@ Public Class frmChatSo
         ' A template is keyed by user, code and name together. With no such row it is inserted;
         ' otherwise, after confirmation, only its text is overwritten.
         If SoDupChk(Code, Name) = False Then
-            InsertSql = String.Format(vbCrLf & "REPLACE INTO chatso (cs_id, cs_socode, cs_soname, cs_so, cs_etc1, cs_etc2, cs_etc3, cs_etc4, cs_etc5) VALUES " & vbCrLf & "('{0}', '{1}', '{2}', '{3}', '', '', '', '', '') ", SqlEscape(lComR.Name), SqlEscape(Code), SqlEscape(Name), So)
+            SaveSql = String.Format(vbCrLf & "REPLACE INTO chatso (cs_id, cs_socode, cs_soname, cs_so, cs_etc1, cs_etc2, cs_etc3, cs_etc4, cs_etc5) VALUES " & vbCrLf & "('{0}', '{1}', '{2}', '{3}', '', '', '', '', '') ", SqlEscape(lComR.Name), SqlEscape(Code), SqlEscape(Name), So)
         Else
             If Msg("약속코드를 덮어쓰시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then
                 Exit Sub
             End If
 
-            InsertSql = String.Format(" " & vbCrLf & "UPDATE chatso SET " & vbCrLf & "cs_so = '{0}' " & vbCrLf & "WHERE cs_id = '{1}' " & vbCrLf & "AND cs_socode = '{2}' " & vbCrLf & "AND cs_soname = '{3}' ", So, SqlEscape(lComR.Name), SqlEscape(Code), SqlEscape(Name))
+            SaveSql = String.Format(" " & vbCrLf & "UPDATE chatso SET " & vbCrLf & "cs_so = '{0}' " & vbCrLf & "WHERE cs_id = '{1}' " & vbCrLf & "AND cs_socode = '{2}' " & vbCrLf & "AND cs_soname = '{3}' ", So, SqlEscape(lComR.Name), SqlEscape(Code), SqlEscape(Name))
         End If
 
-        My_EXECUTE(myCon, InsertSql, WSREC.DBDir)
+        My_EXECUTE(myCon, SaveSql, WSREC.DBDir)
         Clear()
         ChatSoRead()
     End Sub
@@ -186,16 +186,16 @@ Public Class frmChatSo
                 Exit Sub
             End If
 
-            ' With TabBool set, a double-click loads the row into the edit fields and switches to
+            ' With RegisterMode set, a double-click loads the row into the edit fields and switches to
             ' the first tab. Cancel keeps Spread from starting its own cell edit.
-            If TabBool = True Then
+            If RegisterMode = True Then
                 TxtCode.Text = Trim(.Cells(e.Row, .Columns("약속코드").Index).Value & "")
                 TxtName.Text = Trim(.Cells(e.Row, .Columns("약속이름").Index).Value & "")
                 TxtSo.Text = Trim(.Cells(e.Row, .Columns("약속내용").Index).Value & "")
                 TabSo.SelectedTabIndex = 0
                 e.Cancel = True
             Else
-                ' Without TabBool the form acts as a picker: SoText holds the chosen text once the
+                ' Without RegisterMode the form acts as a picker: SoText holds the chosen text once the
                 ' form closes.
                 SoText = Trim(.Cells(e.Row, .Columns("약속내용").Index).Value & "")
                 Me.Close()

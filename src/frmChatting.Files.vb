@@ -215,7 +215,7 @@ Partial Public Class frmChatting
         Dim frmchatso As New frmChatSo
         With frmchatso
             .lComR = Me.LocalComputerRecord
-            .TabBool = False
+            .RegisterMode = False
 
             ' The phrase dialog opens 250 pixels left of and 50 pixels above this form.
             frmchatso.Location = New Point(Me.Location.X - 250, Me.Location.Y - 50)
@@ -234,7 +234,7 @@ Partial Public Class frmChatting
         Dim frmchatso As New frmChatSo
         With frmchatso
             .lComR = Me.LocalComputerRecord
-            .TabBool = True
+            .RegisterMode = True
 
             frmchatso.Location = New Point(Me.Location.X - 250, Me.Location.Y - 50)
             .ShowDialog()
