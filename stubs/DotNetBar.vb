@@ -716,6 +716,6 @@ Namespace Global.DevComponents.Editors
 End Namespace
 
 Namespace Global.DevComponents.Editors.ValueFormatting
-  Public Class Zz_NamespaceMarker
+  Public Class NamespaceMarker
   End Class
 End Namespace

@@ -60,10 +60,10 @@ Namespace Global.FarPoint.Win.Spread
     ''' Builds one sheet from a resource string: one column per line as "tag|label|width|visible" (width and visible optional). Each such
     ''' column gets a wrapping text cell type. Nothing (or an empty string) gives one empty sheet.
     ''' </summary>
-    Public Sub New(legacy As LegacyBehaviors, controls As Object)
+    Public Sub New(legacy As LegacyBehaviors, resource As Object)
       Me.New()
       Dim sheet As New SheetView
-      Dim text As String = If(TryCast(controls, String), "")
+      Dim text As String = If(TryCast(resource, String), "")
       For Each line In text.Split({ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
         Dim f = line.Trim().Split("|"c)
         If f.Length < 2 Then Continue For
@@ -1619,7 +1619,7 @@ Namespace Global.FarPoint.Win
   End Class
 
   Public Enum ComplexBorderSideStyle
-    Zz_None
+    None
   End Enum
 
   Public Enum HorizontalAlignment
