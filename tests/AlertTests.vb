@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 
 ''' <summary>
 ''' The messenger's 3-second poll (TimerMessenger): chat and memo alerts, the unread counts in the
-''' chat list and a lost connection (issue #10). COM-B and COM-C are played through their own chat
+''' chat list and a lost connection. COM-B and COM-C are played through their own chat
 ''' windows.
 ''' </summary>
 Public Class AlertTests

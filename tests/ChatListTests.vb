@@ -4,7 +4,7 @@ Imports FarPoint.Win.Spread
 
 ''' <summary>
 ''' The messenger's chat lists: the list of rooms, opening and starting chats from the lists,
-''' group chats and the invitation dialog, the list's menu and the all-chat alert switch (issue #9).
+''' group chats and the invitation dialog, the list's menu and the all-chat alert switch.
 ''' This computer is My.Computer.Name; COM-B (department 01) and COM-C (02) are the others.
 ''' </summary>
 Public Class ChatListTests

@@ -156,7 +156,7 @@ Public Class ChatWindowTests
         Return list
     End Function
 
-    ' ---- 1. open ----
+    ' ---- open ----
 
     <Fact>
     Public Sub OneToOneChatIsCreatedThenReopenedWithDateLinesAndTimes()
@@ -212,7 +212,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 2. send ----
+    ' ---- send ----
 
     <Fact>
     Public Sub SendingSavesTheMessageAndCountsItUnreadForTheOtherSide()
@@ -237,7 +237,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 3. receive ----
+    ' ---- receive ----
 
     <Fact>
     Public Sub NewMessagesShowAndAreReadWhileTheWindowHasTheFocus()
@@ -319,7 +319,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 4. group room ----
+    ' ---- group room ----
 
     <Fact>
     Public Sub InvitingAddsTheMemberWithTheInvitedLine()
@@ -406,7 +406,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 5. alert ----
+    ' ---- alert ----
 
     <Fact>
     Public Sub TheRoomAlertIsSwitchedForThisMember()
@@ -422,7 +422,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 6. font size ----
+    ' ---- font size ----
 
     <Fact>
     Public Sub TheFontSizeIsKeptInTheSettings()
@@ -456,7 +456,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 7. copy, reply, paste ----
+    ' ---- copy, reply, paste ----
 
     <Fact>
     Public Sub AMessageIsCopiedAndRepliedToAndTheInputCopiedAndPasted()
@@ -522,7 +522,7 @@ Public Class ChatWindowTests
         End Try
     End Sub
 
-    ' ---- 8. files ----
+    ' ---- files ----
 
     <Fact>
     Public Sub AFileIsSentSavedByTheOtherSideAndDeletedByTheSender()

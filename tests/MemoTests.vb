@@ -2,7 +2,7 @@ Imports renmeNo.modChat
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' The notice boards (issue #11): the shared and department memo lists, frmMemoWrite for writing,
+''' The notice boards: the shared and department memo lists, frmMemoWrite for writing,
 ''' reading and editing, deleting, the memo alert switches and the alerts a new memo registers.
 ''' This computer and COM-B are in department 01 (원무과), COM-C in 02, COM-D in 01 with its
 ''' department memo alerts off.
@@ -76,16 +76,16 @@ Public Class MemoTests
         Memos()
         Dim f = ChatListTests.OpenMessenger()
         Try
-            Dim shared1 = f.SprGongtongMemo
-            Assert.Equal(2, shared1.Sheets(0).RowCount)
+            Dim sharedBoard = f.SprGongtongMemo
+            Assert.Equal(2, sharedBoard.Sheets(0).RowCount)
             ' Newest first; the first line cut to 35 characters, the date from bd_indate, the writer.
-            Assert.Equal(2, CInt(ChatListTests.Cell(shared1, 0, "Auto")))
-            Assert.Equal("내 공지", ChatListTests.Cell(shared1, 0, "작성내용"))
-            Assert.Equal("가나다라마바사아자차가나다라마바사아자차가나다라마바사아자차가나다라마...", ChatListTests.Cell(shared1, 1, "작성내용"))
-            Assert.Equal("2026.01.02.", ChatListTests.Cell(shared1, 1, "작성일자"))
-            Assert.Equal("COM-B", ChatListTests.Cell(shared1, 1, "ID"))
-            Assert.Equal("김", ChatListTests.Cell(shared1, 1, "User"))
-            Assert.Equal("00", ChatListTests.Cell(shared1, 1, "Bu"))
+            Assert.Equal(2, CInt(ChatListTests.Cell(sharedBoard, 0, "Auto")))
+            Assert.Equal("내 공지", ChatListTests.Cell(sharedBoard, 0, "작성내용"))
+            Assert.Equal("가나다라마바사아자차가나다라마바사아자차가나다라마바사아자차가나다라마...", ChatListTests.Cell(sharedBoard, 1, "작성내용"))
+            Assert.Equal("2026.01.02.", ChatListTests.Cell(sharedBoard, 1, "작성일자"))
+            Assert.Equal("COM-B", ChatListTests.Cell(sharedBoard, 1, "ID"))
+            Assert.Equal("김", ChatListTests.Cell(sharedBoard, 1, "User"))
+            Assert.Equal("00", ChatListTests.Cell(sharedBoard, 1, "Bu"))
 
             Dim dept = f.SprBuseoMemo
             Assert.Equal(1, dept.Sheets(0).RowCount)
@@ -193,14 +193,14 @@ Public Class MemoTests
             Dim spr = f.SprGongtongMemo
             ' Someone else's memo is refused.
             Dim texts = TestDb.AnswerMessages(Sub() MenuOn(f, spr, 1, f.TsmMemoDelete))
-            Assert.Equal({"본인이 작성한 글만 삭제할 수 있습니다."}, texts.ToArray())
+            Assert.Equal({"본인이 작성한 글만 삭제할 수 있습니다."}, texts)
             Assert.Equal("0", Board(1, "bd_dc"))
 
             ' My own: Cancel keeps it, OK marks it deleted and the board drops it.
             TestDb.AnswerMessages(Sub() MenuOn(f, spr, 0, f.TsmMemoDelete), DialogResult.Cancel)
             Assert.Equal("0", Board(2, "bd_dc"))
             texts = TestDb.AnswerMessages(Sub() MenuOn(f, spr, 0, f.TsmMemoDelete))
-            Assert.Equal({"게시한 메모글을 삭제하시겠습니까?"}, texts.ToArray())
+            Assert.Equal({"게시한 메모글을 삭제하시겠습니까?"}, texts)
             Assert.Equal("1", Board(2, "bd_dc"))
             Assert.Equal(Local, Board(2, "bd_dcuser"))
             Assert.Equal(1, spr.Sheets(0).RowCount)

@@ -5,8 +5,8 @@ Imports renmeNo.modChat
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' The messenger window itself: start, computer and user lists, registering this computer
-''' (issue #5), and the tray, lock, settings, layout and exit (issue #6).
+''' The messenger window itself: start, computer and user lists, registering this computer,
+''' and the tray, lock, settings, layout and exit.
 ''' This computer is My.Computer.Name (department 01); COM-B (01), COM-C (06, doctor 01) and
 ''' COM-D (02) are the others.
 ''' </summary>
@@ -284,7 +284,7 @@ Public Class MessengerTests
             Assert.False(chat.Visible)
 
             f.TxtPassword.Text = "kim124"
-            Assert.Equal({"비밀번호가 일치하지 않습니다. 다시 입력해주세요."}, TestDb.AnswerMessages(Sub() f.BtnUnLock.PerformClick()).ToArray())
+            Assert.Equal({"비밀번호가 일치하지 않습니다. 다시 입력해주세요."}, TestDb.AnswerMessages(Sub() f.BtnUnLock.PerformClick()))
             Assert.False(f.TabControlClass1.Visible)
             Assert.Equal("", f.TxtPassword.Text)
 
@@ -376,7 +376,7 @@ Public Class MessengerTests
         AddHandler f.NotifyIcon.Disposed, Sub() iconDisposed = True
         AddHandler f.FormClosed, Sub() iconDisposedAtClose = iconDisposed
         Try
-            Assert.Equal({"클릭톡을 종료하시겠습니까?"}, TestDb.AnswerMessages(Sub() f.BtnExit.PerformClick(), DialogResult.Cancel).ToArray())
+            Assert.Equal({"클릭톡을 종료하시겠습니까?"}, TestDb.AnswerMessages(Sub() f.BtnExit.PerformClick(), DialogResult.Cancel))
             Assert.False(f.IsDisposed)
 
             TestDb.AnswerMessages(Sub() f.BtnExit.PerformClick(), DialogResult.OK)

@@ -58,8 +58,7 @@ Public Class PhraseBookTests
             For x = 0 To spr.Width - 1 Step 4
                 Dim cr = spr.GetCellFromPixel(0, 0, x, y)
                 If cr.Row = row AndAlso cr.Column = col Then
-                    Dim e As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
-                    GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(spr, {e})
+                    GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(spr, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
                     GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(spr, {New MouseEventArgs(MouseButtons.Left, 2, x, y, 0)})
                     Return
                 End If
